@@ -1,0 +1,60 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtOfficeAddress3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOfficeZipCode As System.Windows.Forms.TextBox
+    Friend WithEvents lblTitle_OfficeAddress As System.Windows.Forms.Label
+    Friend WithEvents txtOfficeName As System.Windows.Forms.TextBox
+    Friend WithEvents cboOccupation As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTitle_Occupation As System.Windows.Forms.Label
+    Friend WithEvents ugbMemberAttribute As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblTitle_SubMail As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_PCMail As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_CellularPhone As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Tel As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_ZipCode As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Sex As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Age As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Birthday As System.Windows.Forms.Label
+    Friend WithEvents txtSubMail As System.Windows.Forms.TextBox
+    Friend WithEvents txtPCMail As System.Windows.Forms.TextBox
+    Friend WithEvents txtCellularPhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtTel As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtZipCode As System.Windows.Forms.TextBox
+    Friend WithEvents lblTitle_Address As System.Windows.Forms.Label
+    Friend WithEvents cboBloodType As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTitle_BloodType As System.Windows.Forms.Label
+    Friend WithEvents cboSex As System.Windows.Forms.ComboBox
+    Friend WithEvents lblAge_Constellation As System.Windows.Forms.Label
+    Friend WithEvents cboBirthday_Day As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBirthday_Year As System.Windows.Forms.ComboBox
+    Friend WithEvents cboBirthday_Month As System.Windows.Forms.ComboBox
+    Friend WithEvents btnTab1EndProgram As System.Windows.Forms.Button
+    Friend WithEvents ugbMemberInfo4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblTitle_MemberKana3 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_MemberName3 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_MemberNo3 As System.Windows.Forms.Label
+    Friend WithEvents txtMemberName3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemberKana3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemberNo3 As System.Windows.Forms.TextBox
+    Friend WithEvents ugrMemberNote As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents dgvMemberNote As System.Windows.Forms.DataGridView
+    Friend WithEvents ugrRecordCalender As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ugbMemberInfo2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblTitle_MemberKana2 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_MemberName2 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_MemberNo2 As System.Windows.Forms.Label
+    Friend WithEvents txtMemberName2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemberKana2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemberNo2 As System.Windows.Forms.TextBox
+    Friend WithEvents ugbPhotoInfo As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblPhotoComment As System.Windows.Forms.Label
+    Friend WithEvents txtPhotoComment2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhotoComment1 As System.Windows.Forms.TextBox
+    Friend WithEvents picPhoto2 As System.Windows.Forms.PictureBox
+    Friend WithEvents picPhoto1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ugrMemberUnquete As Infragistics.Win.Misc.UltraGroupBox
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblTitle_MediaDetails As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Media As System.Windows.Forms.Label
+    Friend WithEvents txtMediaDetails As System.Windows.Forms.TextBox
+    Friend WithEvents cboMedia As System.Windows.Forms.ComboBox
+    Friend WithEvents cboUnquete5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboUnquete4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboUnquete3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboUnquete2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboUnquete1 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTitle_Unquete5 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Unquete4 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Unquete3 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Unquete2 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Unquete1 As System.Windows.Forms.Label
+    Friend WithEvents ugbAnniversary As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cboAnniversary_Year5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Year4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Year3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Year2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Year1 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtlblAnniversary5 As System.Windows.Forms.TextBox
+    Friend WithEvents cboAnniversary_Day5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Month5 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtlblAnniversary4 As System.Windows.Forms.TextBox
+    Friend WithEvents cboAnniversary_Day4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Month4 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtlblAnniversary3 As System.Windows.Forms.TextBox
+    Friend WithEvents cboAnniversary_Day3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Month3 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtlblAnniversary2 As System.Windows.Forms.TextBox
+    Friend WithEvents cboAnniversary_Day2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Month2 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtlblAnniversary1 As System.Windows.Forms.TextBox
+    Friend WithEvents cboAnniversary_Day1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAnniversary_Month1 As System.Windows.Forms.ComboBox
+    Friend WithEvents btnTab7Extract As System.Windows.Forms.Button
+    Friend WithEvents btnSearch_OwnerZipCode As System.Windows.Forms.Button
+    Friend WithEvents lblTitle_OwnerURL As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerMail As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerCellularPhone As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerTel As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerAddress As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerZipCode As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerBirthday As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerKana As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OwnerName As System.Windows.Forms.Label
+    Friend WithEvents txtOwnerURL As System.Windows.Forms.TextBox
+    Friend WithEvents txtOwnerMail As System.Windows.Forms.TextBox
+    Friend WithEvents txtOwnerCellularPhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtOwnerTel As System.Windows.Forms.TextBox
+    Friend WithEvents txtOwnerAddress3 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnZipCodeUpdate As System.Windows.Forms.Button
+    Friend WithEvents cboStatus1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtRemarks As System.Windows.Forms.RichTextBox
+    Friend WithEvents txtMemberNoteDetails As System.Windows.Forms.RichTextBox
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents btnCustomerDel As System.Windows.Forms.Button
+    Friend WithEvents chkOfficeAddrPref As System.Windows.Forms.CheckBox
+    Friend WithEvents btnInputHistoryMemo As System.Windows.Forms.Button
+    Friend WithEvents lnkMemoFilePath As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnAllCheck As System.Windows.Forms.Button
+    Friend WithEvents btnReleaseCheck As System.Windows.Forms.Button
+    Friend WithEvents btnShow_Map As System.Windows.Forms.Button
+    Friend WithEvents btnShow_OfficeMap As System.Windows.Forms.Button
+    Friend WithEvents btnShow_Site As System.Windows.Forms.Button
+    Friend WithEvents btnSearch_ZipCode As System.Windows.Forms.Button
+    Friend WithEvents btnSearch_OfficeZipCode As System.Windows.Forms.Button
+    Friend WithEvents UltraGroupBox4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cboOwnerAddress1 As System.Windows.Forms.ComboBox
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents btnDataRestore As System.Windows.Forms.Button
+    Friend WithEvents btnDataBackup As System.Windows.Forms.Button
+    Friend WithEvents lblTitleCosutomerMemoDatail As System.Windows.Forms.Label
+    Friend WithEvents btnMail1 As System.Windows.Forms.Button
+    Friend WithEvents btnMail2 As System.Windows.Forms.Button
+    Friend WithEvents cnsMemberNote As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cnsMemberNoteModify As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pctMemoFile As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnDockClose As System.Windows.Forms.Button
+    Friend WithEvents DockableWindow2 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents chkFax As System.Windows.Forms.CheckBox
+    Friend WithEvents lblBloodType_Constellation As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents colMemberNote_Del As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colMemberNote_Date As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colMemberNote_Title As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UltraGroupBox10 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents WindowDockingArea2 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents DockableWindow3 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtTelSearch As System.Windows.Forms.TextBox
+    Friend WithEvents dgvTelSearch As System.Windows.Forms.DataGridView
+    Friend WithEvents btnDockClose2 As System.Windows.Forms.Button
+    Friend WithEvents btnDataImport As System.Windows.Forms.Button
+    Friend WithEvents btnPasswdSetting As System.Windows.Forms.Button
+    Friend WithEvents btnPrintLabel As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents udmMember_Search As Infragistics.Win.UltraWinDock.UltraDockManager
+    Friend WithEvents pnlMember_Search As System.Windows.Forms.Panel
+    Friend WithEvents dgvMemberSearch As System.Windows.Forms.DataGridView
+    Friend WithEvents btnMemberSearch_VAll As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_V As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_VE As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_VI As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_VA As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Ra As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Ya As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Ma As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Ha As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Na As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Ta As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Sa As System.Windows.Forms.Button
+    Friend WithEvents btnMemberSearch_Ka As System.Windows.Forms.Button
+    Friend WithEvents DockableWindow1 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents WindowDockingArea1 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents uclRhythmSales1 As Infragistics.Win.UltraWinSchedule.UltraCalendarLook
+    Friend WithEvents uciRhythmSales1 As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents utcRhythmSales As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents btnTab1NewEntry As System.Windows.Forms.Button
+    Friend WithEvents ugbMemberInfo1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblTitle_MemberKana1 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_MemberName1 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_MemberNo1 As System.Windows.Forms.Label
+    Friend WithEvents txtMemberName1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemberKana1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemberNo1 As System.Windows.Forms.TextBox
+    Friend WithEvents ugbMemberOfficeInfo As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblTitle_Remarks As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_URL As System.Windows.Forms.Label
+    Friend WithEvents lblOfficeTel As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Position As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_Post As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OfficeZipCode As System.Windows.Forms.Label
+    Friend WithEvents lblTitle_OfficeName As System.Windows.Forms.Label
+    Friend WithEvents txtURL As System.Windows.Forms.TextBox
+    Friend WithEvents txtOfficeTel As System.Windows.Forms.TextBox
+    Friend WithEvents txtPosition As System.Windows.Forms.TextBox
+    Friend WithEvents txtPost As System.Windows.Forms.TextBox
+End Class
