@@ -194,6 +194,14 @@ Public Class Authentication
         End If
     End Function
 
+    ''' <summary>
+    '''     文字列のMD5ハッシュをsetDataと同じ形式(XX-XX-...)で返します
+    ''' </summary>
+    Friend Shared Function ComputeHash(ByVal str As String) As String
+        Dim md5 As New MD5CryptoServiceProvider()
+        Return BitConverter.ToString(md5.ComputeHash(Encoding.ASCII.GetBytes(str)))
+    End Function
+
     Public Enum ResultAuth
         Cancel     '認証失敗
         Ok         '認証成功

@@ -18,6 +18,8 @@ Public Class EnumDef
         NoSend = 0
         Home
         Office
+        SendToHome = Home
+        SendToOffice = Office
     End Enum
 
     ''' <summary>
@@ -50,6 +52,25 @@ Public Class EnumDef
         Aquarius        'みずがめ
         Pisces          'うお
         Unknown
+    End Enum
+
+    ''' <summary>
+    ''' 星座(取込用)
+    ''' </summary>
+    ''' <remarks></remarks>
+    Public Enum HoroscopeMode
+        Aries = Horoscope.Aries
+        Taure = Horoscope.Taurus
+        Gemini = Horoscope.Gemini
+        Cancer = Horoscope.Cancer
+        Leo = Horoscope.Leo
+        Virgo = Horoscope.Virgo
+        Libra = Horoscope.Libra
+        Scorpio = Horoscope.Scorpius
+        Sagittarius = Horoscope.Sagittarius
+        Capricorn = Horoscope.Capricornus
+        Aquarius = Horoscope.Aquarius
+        Pisces = Horoscope.Pisces
     End Enum
 
     ''' <summary>
@@ -113,6 +134,8 @@ Public Class EnumDef
         Enquete3 = DispStatus.Enquete3          '回答３
         Enquete4 = DispStatus.Enquete4          '回答４
         Enquete5 = DispStatus.Enquete5          '回答５
+        Biko = DispStatus.EnqueteItem           'アンケート項目名
+        EnqueteDetail = DispStatus.Enquete1     'アンケート回答
     End Enum
 
     ''' <summary>
@@ -134,6 +157,30 @@ Public Class EnumDef
         StepPattern = 40        '職種
         StepDetail              '年代
         StatLast = 99           '全体
+        '名称マスタ画面
+        DispDB_Staff = Occupation
+        DispDB_Media = Media
+        DispCondition = Condition
+        DispEnquete = EnqueteItem
+        DispItem = Enquete1
+        DispCount = Enquete2
+        DispDate = Enquete3
+        DispText = Enquete4
+        DispTimes = Enquete5
+        DispAll = StatLast
+        Browse = 100
+        '使用者情報登録画面
+        OwnerDisp = OwnerInfo
+        JobDisp = Occupation
+        ReasonDisp = Media
+        RateDisp = Condition
+        ChooseBikoDisp = EnqueteItem
+        BikoDisp1 = Enquete1
+        BikoDisp2 = Enquete2
+        BikoDisp3 = Enquete3
+        BikoDisp4 = Enquete4
+        BikoDisp5 = Enquete5
+        OwnerSetEnd = 101
     End Enum
 
     Public Enum ProductName
@@ -142,6 +189,7 @@ Public Class EnumDef
         RhythmDB
         RhythmSalesPro
         RhythmDBPro
+        Rhythm = RhythmDB
     End Enum
 
     Public Enum DisplaySizeMode As Integer
@@ -195,6 +243,50 @@ Public Class EnumDef
         ProductIDAuthErr_Pro
         'アカウント
         AccountNotFondErr
+        'RhythmDBでの呼び名
+        INSERTING_DATA = DataRegistQuestion
+        DELETING_DATA = DataDeleteQuestion
+        SAVING = SaveQuestion
+        ANY_CHANGE_SAVING = ChangeSaveQuestion
+        RECOVERING_DATA_CONF = RestoreQuestion
+        SHELL_FILE_CONF = SaveFileOpenQuestion
+        SUCCESSFULLY_FINISHED = OkOperationInfomation
+        SUCCESSFULLY_SAVED = OkRegistInfomation
+        FAILD_TO_TASK = NgOperationInfomation
+        FAILD_TO_SAVE_FILE = NgOperationFileSaveInfomation
+        NOT_FOUNT_DATA = NotFondDataInfomation
+        NOT_FOUNT_FILE = NotFondFileInfomation
+        NOT_SELECTED = NotDesignateWarning
+        REQUERED_FIELD = IndispensableWarning
+        ENDDATE_REL_STARTDATE = DateTimeRangeWarning
+        TOO_MUCH_CHARS = TextLengthWarning
+        NOT_FOUND_PROD = ItemDataNothing
+        KakuninHenkou = ChangeSaveQuestion
+        Ques_Modified = ChangeSaveQuestion
+        AskCustomerSave = ChangeSaveQuestion
+        ExitSave = ChangeSaveQuestion
+        SaveChangeConfirm = ChangeSaveQuestion
+        KakuninTouroku = DataRegistQuestion
+        AskRegistration = DataRegistQuestion
+        Save = SaveQuestion
+        CheckSave = SaveQuestion
+        DataRestore = RestoreQuestion
+        DeleteSelect = DataDeleteQuestion
+        DeleteConfirm = DataDeleteQuestion
+        SaveConfirm = SaveFileOpenQuestion
+        CompleteBackup = OkOperationInfomation
+        ProcessComp = OkOperationInfomation
+        SUCCESS = OkOperationInfomation
+        Registered = OkRegistInfomation
+        Information = NotFondDataInfomation
+        AppearanceOfThereWasn = NotFondDataInfomation
+        DidNotSelectAnyItem = NotDesignateWarning
+        FileNotFound = NotFondFileInfomation
+        FileOpenError = NgOperationInfomation
+        ProcessExecutionErr = NgOperationInfomation
+        ProcessSaveErr = NgOperationFileSaveInfomation
+        Necessary = IndispensableWarning
+        MaxLength = TextLengthWarning
     End Enum
 
     ''' <summary>
@@ -206,6 +298,19 @@ Public Class EnumDef
         Warn
         Info
         Question
+        ERROR_ICON = Err
+        [Error] = Err
+        ErrorM = Err
+        Critical = Err
+        [Stop] = Err
+        ModifiedError = Err
+        WARNING = Warn
+        Exclamation = Warn
+        ExclamationForConfirm_YN = Warn
+        INFORMATION = Info
+        Informational = Info
+        OK_DefaultInformation = Info
+        Confirm = Question
     End Enum
 
     ''' <summary>

@@ -1,0 +1,2 @@
+' The dialogs are driven one at a time on the test's own thread.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
