@@ -7,7 +7,7 @@ Public Class DataPath
     Public Shared Function GetDataDirPath() As String
         Dim strDataPath As String = _
             Environment.GetEnvironmentVariable("SystemDrive") & _
-            "\ObdeVia\RhythmSales\"
+            "\ObdeVia\RhythmSales\".Replace("\"c, IO.Path.DirectorySeparatorChar)
         Return strDataPath
     End Function
 
@@ -18,7 +18,7 @@ Public Class DataPath
     End Function
 
     Public Shared Function GetDataPicDirPath() As String
-        Return GetDataDirPath() & "Pic\"
+        Return GetDataDirPath() & "Pic\".Replace("\"c, IO.Path.DirectorySeparatorChar)
     End Function
 
 End Class

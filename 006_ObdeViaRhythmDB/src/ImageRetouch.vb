@@ -180,6 +180,43 @@ Partial Public Class ImageRetouch
     Public Event SaveEvent(ByVal sender As Object, ByVal e As System.EventArgs)
 #End Region
 
+#Region "コンストラクタ"
+    '-------------------------------------------------------------------------------
+    'コンストラクタ
+    '-------------------------------------------------------------------------------
+    Public Sub New()
+        ' この呼び出しは、Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+        ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        '(各プロパティの DefaultValue 属性と同じ値を初期値とする)
+        Me.ExportImagePixelSizeMode = ExportImagePixelSize_Enum.VGA
+        Me.JpegQuality = 100
+        Me.ImageBackColor = Color.White
+        Me.InitialDirectory = CSIDL_DRIVES
+        Me.MemoryOpenImageDirecotry = True
+        Me.TurnBtnAngle = 90
+        Me.HistoryNum = 1
+        Me.SelectRangeUseRate = False
+        Me.SelectRangeRate = New Size(1, 1)
+        Me.OutputEventMsg = True
+
+        ' 画像なしの状態(イメージ・回転角・操作履歴のリストは画像を読み込んだ時に生成する)
+        Me.m_OriginImage = Nothing
+        Me.m_Image = Nothing
+        Me.m_dblNowAngle = Nothing
+        Me.m_WorkingElem = Nothing
+        Me.m_intNowWorking = 0
+        Me.m_NowToolMode = NowToolMode_Enum.NoImage
+        ' 選択範囲確定前は -1,-1
+        Me.m_SelectRange_StartPx = New Point(-1, -1)
+        Me.m_SelectRange = New Point(-1, -1)
+
+        ' ボタンの使用可否・ステータス表示の初期状態を設定
+        Me.PrinovioImageRetouch_Load(Me, New System.EventArgs)
+    End Sub
+#End Region
+
 #Region "プロパティ"
     '----------------------------------------------------------------------
     'イメージオブジェクトプロパティ
@@ -1147,6 +1184,70 @@ Partial Public Class ImageRetouch
             btnBack.Enabled = True
         End If
     End Sub
+    '----------------------------------------------------------------------
+    'イメージ初期化内部処理
+    '----------------------------------------------------------------------
+    ''' <summary>
+    ''' 新しいイメージを処理元とし、回転角・操作履歴・選択範囲を初期化して描画する。
+    ''' bmpImg はそのまま保持するので、呼出元で複製したものを渡すこと。
+    ''' </summary>
+    Private Sub InitNewImage(ByVal bmpImg As Bitmap)
+        Dim BaseElem As List(Of Integer)
+
+        ' 処理元イメージ・描画後イメージ・回転角(いずれも0番目が現在の状態)
+        m_OriginImage = New List(Of Bitmap)
+        m_OriginImage.Add(bmpImg)
+        m_Image = New List(Of Bitmap)
+        m_Image.Add(Nothing)
+        m_dblNowAngle = New List(Of Double)
+        m_dblNowAngle.Add(0)
+
+        ' 操作履歴(0番目は基準。参照位置はすべて現在の状態)
+        BaseElem = New List(Of Integer)
+        BaseElem.Add(0)     '処理元イメージ
+        BaseElem.Add(0)     '描画後イメージ
+        BaseElem.Add(0)     '回転角
+        m_WorkingElem = New List(Of List(Of Integer))
+        m_WorkingElem.Add(BaseElem)
+        m_intNowWorking = 0
+
+        ' 選択範囲を解除
+        Me.ResetSelectRange()
+        m_NowToolMode = NowToolMode_Enum.None
+
+        ' 描画後イメージ(m_Image(0))を作成
+        Me.OutputDraw()
+
+        ' ボタンの使用可否
+        Me.btnClearImage.Enabled = True
+        Me.btnBack.Enabled = False
+        Me.btnLeftTurn.Enabled = True
+        Me.btnRightTurn.Enabled = True
+        Me.btnSelectRange.Enabled = True
+
+        Me.lblImageSize.Text = m_Image(0).Width.ToString & "x" & m_Image(0).Height.ToString
+        Me.lblPointerLocatin.Text = "---x---"
+        Me.picWorkingImage.Refresh()
+        OutputEventMessage("NewImageEvent(新たなイメージを読み込んだ)")
+        RaiseEvent NewImageEvent(Me, New System.EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' 選択範囲を未指定(-1,-1)に戻し、範囲指定モードを終える。イベントは発生させない。
+    ''' </summary>
+    Private Sub ResetSelectRange()
+        m_SelectRange_StartPx = New Point(-1, -1)
+        m_SelectRange = New Point(-1, -1)
+        If m_Image Is Nothing Then
+            m_NowToolMode = NowToolMode_Enum.NoImage
+        Else
+            m_NowToolMode = NowToolMode_Enum.None
+        End If
+        Me.btnSelectRange.Checked = False
+        Me.btnCanselSelectRange.Enabled = False
+        Me.btnTrimming.Enabled = False
+        Me.picWorkingImage.Cursor = Cursors.Default
+    End Sub
 #End Region
 
 #Region "公開メソッド"
@@ -1375,6 +1476,59 @@ Partial Public Class ImageRetouch
         Catch ex As Exception
             OutputErrMessage(ex)
             lblStatus.Text = "トリミングに失敗"
+            Throw New ApplicationException(ex.Message, ex)
+        End Try
+    End Sub
+
+    '画像をクリア
+    Public Sub ClearImage()
+        Try
+            ' 選択範囲・履歴・イメージをすべて破棄して画像なしの状態に戻す
+            Me.ResetSelectRange()
+            If m_Image IsNot Nothing Then
+                ' 描画後イメージはコントロール内だけで使う複製なので破棄する
+                ' (処理元イメージは OriginImage プロパティで呼出元に渡している場合があるので破棄しない)
+                For Each bmpImage As Bitmap In m_Image
+                    If bmpImage IsNot Nothing Then bmpImage.Dispose()
+                Next
+            End If
+            m_OriginImage = Nothing
+            m_Image = Nothing
+            m_dblNowAngle = Nothing
+            m_WorkingElem = Nothing
+            m_intNowWorking = 0
+            m_NowToolMode = NowToolMode_Enum.NoImage
+
+            ' ボタンの使用可否・ステータス表示を初期状態に戻す
+            Me.btnClearImage.Enabled = False
+            Me.btnBack.Enabled = False
+            Me.btnLeftTurn.Enabled = False
+            Me.btnRightTurn.Enabled = False
+            Me.btnSelectRange.Enabled = False
+            Me.lblStatus.Text = ""
+            Me.lblFilePath.ToolTipText = ""
+            Me.lblFilePath.Text = ""
+            Me.lblImageSize.Text = "---x---"
+            Me.lblPointerLocatin.Text = "---x---"
+            Me.picWorkingImage.Refresh()
+            OutputEventMessage("ClearImageEvent(編集中のイメージをクリアした)")
+            RaiseEvent ClearImageEvent(Me, New System.EventArgs)
+        Catch ex As Exception
+            OutputErrMessage(ex)
+            lblStatus.Text = "クリアに失敗"
+            Throw New ApplicationException(ex.Message, ex)
+        End Try
+    End Sub
+
+    '選択範囲の解除
+    Public Sub CanselSelectRange()
+        Try
+            Me.ResetSelectRange()
+            Me.picWorkingImage.Refresh()
+            OutputEventMessage("SelectRangeCanselEvent(選択範囲が解除された)")
+            RaiseEvent SelectRangeCanselEvent(Me, New System.EventArgs)
+        Catch ex As Exception
+            OutputErrMessage(ex)
             Throw New ApplicationException(ex.Message, ex)
         End Try
     End Sub

@@ -72,7 +72,7 @@ Public Class frmInputProductSerial
                 strActElement = Mid(strActElement, 1, 1) & Mid(strActElement, 6, 1) & Mid(strActElement, 11, 1) & Mid(strActElement, 16, 1) & Mid(strActElement, 21, 1)
 
                 adp.UpdateQuery(strActElement, "ActivationClaimKey_DB")
-                Rhythm.Shared.MessageBox_Rhythm.Show("プロダクトIDが", EnumDef.MessageBoxTextMode.Registered)
+                MessageBox_Rhythm.Show("プロダクトIDが", EnumDef.MessageBoxTextMode.Registered)
                 frmInputActivation.Show()
 
                 Me.Close()
@@ -83,7 +83,7 @@ Public Class frmInputProductSerial
             End If
 
         Catch exApp As ApplicationException
-            Rhythm.Shared.MessageBox_Rhythm.Show(exApp.Message, EnumDef.MessageBoxIconMode.Stop)
+            MessageBox_Rhythm.Show(exApp.Message, EnumDef.MessageBoxIconMode.Stop)
         End Try
 
     End Sub
@@ -168,7 +168,7 @@ Public Class frmInputProductSerial
                     frmMain.Show()
                     Me.Close()
                 Else
-                    Rhythm.Shared.MessageBox_Rhythm.Show("アクティベーション解除キーが一致しません。" & vbCrLf & _
+                    MessageBox_Rhythm.Show("アクティベーション解除キーが一致しません。" & vbCrLf & _
                                                     "プロダクトキーの再入力と、再アクティベーションを行ってください。" & vbCrLf & vbCrLf & _
                                                     "新しいPCに製品を移動した場合は、アクティベーション解除キーを再発行する必要がありますので、販売会社に確認して下さい。" _
                                                     , MessageBoxButtons.OK, EnumDef.MessageBoxIconMode.Stop)
@@ -195,7 +195,7 @@ Public Class frmInputProductSerial
 
         Catch exApp As ApplicationException
             ' After the message, End terminates the application at once.
-            ObdeVia.Rhythm.Shared.MessageBox_Rhythm.Show(exApp.Message, EnumDef.MessageBoxIconMode.Stop)
+            MessageBox_Rhythm.Show(exApp.Message, EnumDef.MessageBoxIconMode.Stop)
             End
         End Try
 
@@ -251,7 +251,7 @@ Public Class frmInputProductSerial
 
         Dim dlgrst As System.Windows.Forms.DialogResult
 
-        dlgrst = Rhythm.Shared.MessageBox_Rhythm.Show("フリー版での使用が選択されました。" & vbCrLf & vbCrLf & _
+        dlgrst = MessageBox_Rhythm.Show("フリー版での使用が選択されました。" & vbCrLf & vbCrLf & _
                         "フリー版では顧客の登録可能人数が３０名になります。" & vbCrLf & vbCrLf & _
                         "製品の全機能をお使い頂く場合は製品版の購入後、プロダクトＩＤを入力して下さい。", MessageBoxButtons.OKCancel, EnumDef.MessageBoxIconMode.Confirm)
 
@@ -332,9 +332,9 @@ Public Class frmInputProductSerial
         ' An ApplicationException is shown as a user message and the application continues.
         ' Anything else is logged and the process exits with code -1.
         If TypeOf (e.Exception) Is ApplicationException Then
-            Rhythm.Shared.MessageBox_Rhythm.Show(e.Exception.Message, EnumDef.MessageBoxIconMode.Stop)
+            MessageBox_Rhythm.Show(e.Exception.Message, EnumDef.MessageBoxIconMode.Stop)
         Else
-            Rhythm.Shared.MessageBox_Rhythm.Show(c_strErrMsg & e.Exception.Message, EnumDef.MessageBoxIconMode.Information)
+            MessageBox_Rhythm.Show(c_strErrMsg & e.Exception.Message, EnumDef.MessageBoxIconMode.Information)
             OutPutLogErr(e.Exception)
             Environment.Exit(-1)
         End If
@@ -356,9 +356,9 @@ Public Class frmInputProductSerial
         Dim ex As Exception = DirectCast(e.ExceptionObject, Exception)
         If Not ex Is Nothing Then
             If TypeOf (ex) Is ApplicationException Then
-                Rhythm.Shared.MessageBox_Rhythm.Show(ex.Message, EnumDef.MessageBoxIconMode.Stop)
+                MessageBox_Rhythm.Show(ex.Message, EnumDef.MessageBoxIconMode.Stop)
             Else
-                Rhythm.Shared.MessageBox_Rhythm.Show(c_strErrMsg & ex.Message, EnumDef.MessageBoxIconMode.Information)
+                MessageBox_Rhythm.Show(c_strErrMsg & ex.Message, EnumDef.MessageBoxIconMode.Information)
                 OutPutLogErr(ex)
                 Environment.Exit(-1)
             End If

@@ -151,7 +151,7 @@ Partial Public Class frmMain
 		' Only Cancel refuses access. Every other result, including a reset, returns True.
 		If rc = ObdeVia.Rhythm.Shared.Authentication.ResultAuth.Cancel Then
 			Return False
-		ElseIf rc = ObdeVia.Rhythm.Shared.Authentication.ResultAuth.ResetPassword Then
+		ElseIf rc = ObdeVia.Rhythm.Shared.Authentication.ResultAuth.PasswordDelete Then
 			' ResetPassword blanks the password, the question and the answer together. They
 			' are stored as empty strings, not DBNull.
 			For Each dr2 In ds2.Rows

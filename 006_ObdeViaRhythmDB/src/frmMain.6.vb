@@ -689,7 +689,7 @@ Partial Public Class frmMain
 
         Dim ad As New Address
         ad.Todofuken = dt.Rows(0)("PrefName")
-        ad.Address1 = dt.Rows(0)("CityName") & dt.Rows(0)("TownName")
+        ad.AddressLine = dt.Rows(0)("CityName") & dt.Rows(0)("TownName")
         Return ad
 
     End Function

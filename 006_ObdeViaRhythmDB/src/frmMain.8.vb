@@ -87,7 +87,7 @@ Partial Public Class frmMain
             Dim addr As Address = ConvertZipToAddress(Replace(txtZipCode.Text, "-", ""))
             If Not (addr Is Nothing) Then
                 cboAddress1.Text = addr.Todofuken
-                txtAddress2.Text = addr.ADDRESS1
+                txtAddress2.Text = addr.AddressLine
                 ' Setting Text from code leaves Modified False, so it is set here to make
                 ' change tracking see the new address.
                 txtAddress2.Modified = True
@@ -177,7 +177,7 @@ Partial Public Class frmMain
             Dim addr As Address = ConvertZipToAddress(Replace(txtOfficeZipCode.Text, "-", ""))
             If Not (addr Is Nothing) Then
                 cboOfficeAddress1.Text = addr.Todofuken
-                txtOfficeAddress2.Text = addr.ADDRESS1
+                txtOfficeAddress2.Text = addr.AddressLine
                 txtOfficeAddress2.Modified = True
             End If
         ElseIf Not String.IsNullOrEmpty(txtOfficeAddress2.Text) OrElse String.IsNullOrEmpty(txtOfficeZipCode.Text) Then

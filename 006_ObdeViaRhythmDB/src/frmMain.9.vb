@@ -471,7 +471,7 @@ Partial Public Class frmMain
             ' A lookup that finds nothing leaves every field and the Control table untouched.
             If Not objAddresses Is Nothing Then
                 Me.cboOwnerAddress1.Text = objAddresses.Todofuken
-                Me.txtOwnerAddress2.Text = objAddresses.Gunkukacho
+                Me.txtOwnerAddress2.Text = objAddresses.AddressLine
                 ' Marking the text as modified lets the LostFocus handler treat the filled address
                 ' as an edit.
                 Me.txtOwnerAddress2.Modified = True

@@ -406,6 +406,114 @@ Public Class frmRegOwnerInfo
             Throw
         End Try
     End Sub
+    ''' <summary>
+    ''' 現在のページ（dspStat）の名称マスタを読み込んで dgvNameList に表示する。
+    ''' ページの値がそのまま名称区分（NameDiv）になる：職業1・認知媒体2・ランク3・
+    ''' アンケート項目20・アンケート回答21～25（cboItemSelect で選んだ項目のID＋20）。
+    ''' 保存は EntryNameGridToDataBase が DataSource の NameSettingDataTable を Update する。
+    ''' </summary>
+    Private Sub DispGridFromDatabaseName()
+        Dim adpNameSetting As New ObdeVia.RhythmDB.RhythmDBDataSetTableAdapters.NameSettingTableAdapter
+        Dim dtNameSetting As New RhythmDBDataSet.NameSettingDataTable
+        Dim bytNameDiv As Byte
+
+        Try
+            Select Case dspStat
+                Case EnumDef.DispStatus.JobDisp, EnumDef.DispStatus.ReasonDisp, _
+                        EnumDef.DispStatus.RateDisp, EnumDef.DispStatus.ChooseBikoDisp, _
+                        EnumDef.DispStatus.BikoDisp1, EnumDef.DispStatus.BikoDisp2, _
+                        EnumDef.DispStatus.BikoDisp3, EnumDef.DispStatus.BikoDisp4, _
+                        EnumDef.DispStatus.BikoDisp5
+                    bytNameDiv = CByte(dspStat)
+                Case Else
+                    ' 名称を設定するページではないので一覧を空にする
+                    Me.dgvNameList.DataSource = Nothing
+                    Exit Sub
+            End Select
+
+            '名称マスタ読込
+            adpNameSetting.FillByNameDiv(dtNameSetting, bytNameDiv)
+
+            ' 追加行の区分とIDはテーブル側でも設定する（DefaultValuesNeeded が発生しない環境でも
+            ' 主キーが空にならないように）。IDは削除予定の行も含めた最大値＋１。
+            dtNameSetting.NameDivColumn.DefaultValue = bytNameDiv
+            AddHandler dtNameSetting.TableNewRow, _
+                Sub(sender As Object, e As DataTableNewRowEventArgs)
+                    Dim intMaxNameID As Integer = 0
+                    Dim objNameID As Object
+                    For Each rowName As DataRow In e.Row.Table.Rows
+                        If rowName.RowState = DataRowState.Deleted Then
+                            objNameID = rowName("NameID", DataRowVersion.Original)
+                        Else
+                            objNameID = rowName("NameID")
+                        End If
+                        If Not objNameID Is DBNull.Value AndAlso CInt(objNameID) > intMaxNameID Then
+                            intMaxNameID = CInt(objNameID)
+                        End If
+                    Next
+                    e.Row("NameID") = intMaxNameID + 1
+                End Sub
+
+            ' 列を作り直す（行の検証で件数制限に掛からないよう、一時的にイベントを外す）
+            RemoveHandler Me.dgvNameList.RowValidating, AddressOf Me.dgvNameList_RowValidating
+            Me.dgvNameList.DataSource = Nothing
+            Me.dgvNameList.Columns.Clear()
+            AddHandler Me.dgvNameList.RowValidating, AddressOf Me.dgvNameList_RowValidating
+
+            Me.dgvNameList.AutoGenerateColumns = False
+            ' 件数超過で追加不可にしていた場合も、ページを開き直したら追加できるようにする
+            Me.dgvNameList.AllowUserToAddRows = True
+
+            ' 削除チェックは保存時に削除行として扱う職業・認知媒体のページだけに表示する
+            If dspStat = EnumDef.DispStatus.JobDisp Or dspStat = EnumDef.DispStatus.ReasonDisp Then
+                Dim colDelete As New DataGridViewCheckBoxColumn
+                With colDelete
+                    .Name = "Delete"
+                    .HeaderText = "削除"
+                    .FlatStyle = FlatStyle.Standard
+                    .Width = 40
+                End With
+                Me.dgvNameList.Columns.Add(colDelete)
+            End If
+
+            Dim colNameDiv As New DataGridViewTextBoxColumn
+            With colNameDiv
+                .Name = "NameDiv"
+                .DataPropertyName = "NameDiv"
+                .Visible = False
+            End With
+            Me.dgvNameList.Columns.Add(colNameDiv)
+
+            Dim colNameID As New DataGridViewTextBoxColumn
+            With colNameID
+                .Name = "NameID"
+                .HeaderText = "№"
+                .DataPropertyName = "NameID"
+                .ReadOnly = True
+                .Visible = False
+            End With
+            Me.dgvNameList.Columns.Add(colNameID)
+
+            Dim colNameStr As New DataGridViewTextBoxColumn
+            With colNameStr
+                .Name = "NameStr"
+                .HeaderText = "名前"
+                .DataPropertyName = "NameStr"
+                .MaxInputLength = 50
+                .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            End With
+            Me.dgvNameList.Columns.Add(colNameStr)
+
+            ' 並べ替えはしない（NameID 順のまま）
+            For Each clmGridColumn As DataGridViewColumn In Me.dgvNameList.Columns
+                clmGridColumn.SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
+
+            Me.dgvNameList.DataSource = dtNameSetting
+        Catch ex As Exception
+            Throw
+        End Try
+    End Sub
     Private Sub cmdAllCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAllCancel.Click
         '２ボタン
         If MessageBox_Rhythm.Show("設定を省略してプログラムを起動します。" & vbCrLf & "よろしいですか？", MessageBoxButtons.YesNo, MessageBoxIconMode.Question) = Windows.Forms.DialogResult.Yes Then

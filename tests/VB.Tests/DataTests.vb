@@ -1,11 +1,13 @@
-Imports System.Data.OleDb
+Imports System.Data.Common
 Imports System.IO
+Imports ObdeVia.RhythmDB
 Imports ObdeVia.RhythmDB.RhythmDBDataSetTableAdapters
 Imports Xunit
 
 ''' <summary>
 ''' The program's DataSet and TableAdapters over a copy of the shipped RhythmSales file, in a data
-''' folder under a SystemDrive of the test's own.
+''' folder under a SystemDrive of the test's own. The program's own System.Data.OleDb stand-in is
+''' reached through the System.Data.Common base types, since the framework's OleDb names clash here.
 ''' </summary>
 Public Class DataTests
     Private ReadOnly m_strFile As String
@@ -41,10 +43,11 @@ Public Class DataTests
     <Fact>
     Public Sub NewCustomersGetTheirIdFromIdentityOnRowUpdated()
         Dim adp As New CustomerTableAdapter
-        AddHandler adp.Adapter.RowUpdated, Sub(sender As Object, e As OleDbRowUpdatedEventArgs)
+        AddHandler adp.Adapter.RowUpdated, Sub(sender, e)
                                                 If e.StatementType = StatementType.Insert Then
-                                                    Dim da As OleDbDataAdapter = CType(sender, OleDbDataAdapter)
-                                                    e.Row("CustomerID") = CInt(New OleDbCommand("SELECT @@IDENTITY", da.UpdateCommand.Connection).ExecuteScalar())
+                                                    Dim cm As DbCommand = CType(sender, DbDataAdapter).UpdateCommand.Connection.CreateCommand()
+                                                    cm.CommandText = "SELECT @@IDENTITY"
+                                                    e.Row("CustomerID") = CInt(cm.ExecuteScalar())
                                                     e.Status = UpdateStatus.SkipCurrentRow
                                                 End If
                                             End Sub
@@ -105,15 +108,16 @@ Public Class DataTests
     ''' </summary>
     <Fact>
     Public Sub ZipCodesReplacedInATransactionAreFoundByCode()
-        Dim cn As New OleDbConnection(New CustomerTableAdapter().Connection.ConnectionString)
+        Dim cn As DbConnection = New CustomerTableAdapter().Connection
         cn.Open()
-        Dim tr As OleDbTransaction = cn.BeginTransaction()
-        Dim cmd As New OleDbCommand() With {.Connection = cn, .Transaction = tr}
+        Dim tr As DbTransaction = cn.BeginTransaction()
+        Dim cmd As DbCommand = cn.CreateCommand()
+        cmd.Transaction = tr
         cmd.CommandText = "DELETE * FROM ZipCode"
         cmd.ExecuteNonQuery()
         cmd.CommandText = "INSERT INTO ZipCode (ZipCode , PrefName , CityName , TownName ) VALUES (?,?,?,?) "
         For Each value As String In {"1000001", "東京都", "千代田区", "千代田"}
-            cmd.Parameters.Add(New OleDbParameter("@p", OleDbType.VarChar) With {.Value = value})
+            AddParameter(cmd, value)
         Next
         cmd.ExecuteNonQuery()
         tr.Commit()
@@ -130,31 +134,32 @@ Public Class DataTests
     ''' </summary>
     <Fact>
     Public Sub ExtractionSqlWithParametersClauseSelectsTheRightRows()
-        Dim cn As New OleDbConnection(New CustomerTableAdapter().Connection.ConnectionString)
+        Dim cn As DbConnection = New CustomerTableAdapter().Connection
         cn.Open()
-        Dim insert As New OleDbCommand("INSERT INTO Customer (CustomerName, Birthday, Address1) VALUES (?, ?, ?)", cn)
+        Dim insert As DbCommand = cn.CreateCommand()
+        insert.CommandText = "INSERT INTO Customer (CustomerName, Birthday, Address1) VALUES (?, ?, ?)"
         For Each c As String() In {({"A", "19800402", "東京都"}), ({"B", "20000101", "大阪府"}), ({"C", "19800515", "京都府"})}
             insert.Parameters.Clear()
             For Each v As String In c
-                insert.Parameters.AddWithValue("@v", v)
+                AddParameter(insert, v)
             Next
             insert.ExecuteNonQuery()
         Next
-        Dim cmd As New OleDbCommand("PARAMETERS " & vbCrLf & " pCondPref1 WChar , " & vbCrLf & " pCondPref10 WChar , pCondBirthMonthFrom Char , pCondBirthMonthTo Char ;" & vbCrLf & _
+        Dim cmd As DbCommand = cn.CreateCommand()
+        cmd.CommandText = ("PARAMETERS " & vbCrLf & " pCondPref1 WChar , " & vbCrLf & " pCondPref10 WChar , pCondBirthMonthFrom Char , pCondBirthMonthTo Char ;" & vbCrLf & _
             "SELECT CustomerName, INT((INT(Format(DATE(),'yyyymmdd')) - INT(Customer.Birthday) )/ 10000) AS 年齢 FROM(Customer) " & _
-            "WHERE (Address1 = pCondPref1 OR Address1 = pCondPref10) AND Mid(Birthday, 5, 2) >= pCondBirthMonthFrom AND Mid(Birthday,5,2) <= pCondBirthMonthTo ORDER BY CustomerName", cn)
-        cmd.Parameters.Add(New OleDbParameter("pCondPref1", OleDbType.WChar) With {.Value = "東京都"})
-        cmd.Parameters.Add(New OleDbParameter("pCondPref10", OleDbType.WChar) With {.Value = "京都府"})
-        cmd.Parameters.Add(New OleDbParameter("pCondBirthMonthFrom", OleDbType.Char) With {.Value = "04"})
-        cmd.Parameters.Add(New OleDbParameter("pCondBirthMonthTo", OleDbType.Char) With {.Value = "04"})
-        Dim ds As New DataSet
-        Call New OleDbDataAdapter(cmd).Fill(ds)
+            "WHERE (Address1 = pCondPref1 OR Address1 = pCondPref10) AND Mid(Birthday, 5, 2) >= pCondBirthMonthFrom AND Mid(Birthday,5,2) <= pCondBirthMonthTo ORDER BY CustomerName")
+        For Each v As String In {"東京都", "京都府", "04", "04"}
+            AddParameter(cmd, v)
+        Next
+        Dim ds As New DataTable
+        ds.Load(cmd.ExecuteReader())
         cn.Close()
 
-        Assert.Equal(1, ds.Tables(0).Rows.Count)
-        Assert.Equal("A", ds.Tables(0).Rows(0)("CustomerName"))
+        Assert.Equal(1, ds.Rows.Count)
+        Assert.Equal("A", ds.Rows(0)("CustomerName"))
         Dim age As Integer = Today.Year - 1980 - If(Today < New Date(Today.Year, 4, 2), 1, 0)
-        Assert.Equal(age, CInt(ds.Tables(0).Rows(0)("年齢")))
+        Assert.Equal(age, CInt(ds.Rows(0)("年齢")))
     End Sub
 
     ''' <summary>
@@ -168,9 +173,14 @@ Public Class DataTests
         engine.CompactDatabase(conn & m_strFile & ";", conn & m_strFile & ".tmp;")
         File.Copy(m_strFile & ".tmp", m_strFile, True)
         File.Delete(m_strFile & ".tmp")
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(engine)
 
         Assert.Equal("20250101", New ControlTableAdapter().GetDataByKeyword("OwnerBirthday").Rows(0)("value"))
+    End Sub
+
+    Private Shared Sub AddParameter(ByVal cmd As DbCommand, ByVal value As String)
+        Dim p As DbParameter = cmd.CreateParameter()
+        p.Value = value
+        cmd.Parameters.Add(p)
     End Sub
 
     <Fact>
