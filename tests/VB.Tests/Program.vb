@@ -19,6 +19,36 @@ Friend Module Program
         Return file
     End Function
 
+    Private ReadOnly s_strOpened As String = Path.Combine(Path.GetTempPath(), "RhythmTests", "opened-" & Guid.NewGuid().ToString("N"))
+
+    ''' <summary>
+    ''' The desktop opener (xdg-open), to which the program hands files and addresses, is replaced for
+    ''' the tests by a script that records what it is given.
+    ''' </summary>
+    Sub New()
+        Dim dir As String = s_strOpened & ".bin"
+        Directory.CreateDirectory(dir)
+        IO.File.WriteAllText(Path.Combine(dir, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" >> '" & s_strOpened & "'" & vbLf)
+        Shell("chmod +x " & Path.Combine(dir, "xdg-open"), AppWinStyle.Hide, True)
+        Environment.SetEnvironmentVariable("PATH", dir & ":" & Environment.GetEnvironmentVariable("PATH"))
+    End Sub
+
+    ''' <summary>
+    ''' What the desktop opener has been given since the last call (waits for it a few seconds).
+    ''' </summary>
+    Function Opened() As String
+        For i As Integer = 1 To 50
+            If IO.File.Exists(s_strOpened) Then
+                Threading.Thread.Sleep(100)
+                Dim text As String = IO.File.ReadAllText(s_strOpened)
+                IO.File.Delete(s_strOpened)
+                Return text
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
     ''' <summary>
     ''' The main window on a new database, shown and loaded.
     ''' </summary>
