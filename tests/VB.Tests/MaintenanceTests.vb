@@ -34,6 +34,21 @@ Public Class MaintenanceTests
         timer.Start()
     End Sub
 
+    ''' <summary>Picks file in the next file dialog and clicks its Open/Save button.</summary>
+    Private Shared Sub ChooseFile(ByVal file As String)
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim timer As New Timer With {.Interval = 30}
+        AddHandler timer.Tick, Sub()
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                   If f Is Nothing Then Return
+                                   timer.Dispose()
+                                   Dim dlg As Object = f.GetType().GetField("owner", flags).GetValue(f)
+                                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = file
+                                   CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+                               End Sub
+        timer.Start()
+    End Sub
+
     ''' <summary>The main window as the free edition opens it: frmInputProductSerial has left an empty ProductID_DB row.</summary>
     Private Shared Function OpenFreeEdition() As frmMain
         NewDatabase()
@@ -69,6 +84,36 @@ Public Class MaintenanceTests
         Assert.Equal(1, dlg.dgvCustomerSelect.Rows.Count)
         Assert.Equal("ｲﾉｳｴ", CStr(Sql("SELECT CustomerKana FROM Customer")))
         Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM CustomerNote")))
+        dlg.Close()
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportIsRefusedInTheFreeEditionAndTheImportDialogReadsChecksNumbersAndInsertsTheSample()
+        Dim frm As frmMain = OpenFreeEdition()
+        Sql("INSERT INTO Customer (CustomerNo, CustomerName, CustomerKana) VALUES (1, '青木', 'ｱｵｷ')")
+        Assert.True(ClickExpectingMessage(frm, "btnDataImport"))
+
+        Dim dlg As New frmDataImport()
+        dlg.Show(frm)
+        Application.DoEvents()
+        ChooseFile(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Layout.csv"))
+        dlg.btnReadCsvFile.PerformClick()
+        Assert.Equal(1, dlg.dgvDataImport.Rows.Count)
+        Dim row As DataGridViewRow = dlg.dgvDataImport.Rows(0)
+        Assert.Equal("山田 太郎", CStr(row.Cells("顧客氏名").Value))
+        Assert.Equal("入力された顧客№は既に使用されています。", row.Cells("顧客No").ErrorText)
+        Assert.Equal("", row.Cells("住所(県)").ErrorText)
+
+        dlg.btnClearCustomerNo.PerformClick()
+        dlg.btnAutoNumber.PerformClick()
+        Assert.Equal("2", CStr(row.Cells("顧客No").Value))
+        Assert.Equal("", row.Cells("顧客No").ErrorText)
+        dlg.btnImport.PerformClick()
+
+        Assert.Equal("インポート成功", CStr(row.Cells("Result").Value))
+        Assert.Equal("ﾔﾏﾀﾞ ﾀﾛｳ", CStr(Sql("SELECT CustomerKana FROM Customer WHERE CustomerNo = 2")))
+        Assert.Equal("東京都", CStr(Sql("SELECT Address1 FROM Customer WHERE CustomerNo = 2")))
         dlg.Close()
         frm.Close()
     End Sub
