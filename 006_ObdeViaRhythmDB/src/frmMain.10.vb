@@ -490,10 +490,10 @@ Partial Public Class frmMain
             For Each strFile As String In Directory.GetFiles(strDataDirPath, "*", SearchOption.AllDirectories)
                 Dim strZipEntry As String
 
-                ' The entry name is the full path minus its drive root, with backslashes turned
+                ' The entry name is the full path minus the system drive (SystemDrive), with backslashes turned
                 ' into the forward slashes zip entries use. For example, C:\Data\a.mdb becomes
                 ' Data/a.mdb.
-                strZipEntry = strFile.Remove(0, Path.GetPathRoot(strFile).Length)
+                strZipEntry = strFile.Remove(0, Environment.GetEnvironmentVariable("SystemDrive").Length).TrimStart(Path.DirectorySeparatorChar)
                 strZipEntry = strZipEntry.Replace("\", "/")
 
                 Dim ze As New ZipEntry(strZipEntry)

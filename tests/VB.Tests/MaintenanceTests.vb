@@ -23,19 +23,20 @@ Public Class MaintenanceTests
     End Function
 
     ''' <summary>Answers the next message box with the button giving result.</summary>
-    Private Shared Sub Answer(ByVal result As DialogResult)
+    Private Shared Sub Answer(ByVal result As DialogResult, Optional ByVal after As Action = Nothing)
         Dim timer As New Timer With {.Interval = 30}
         AddHandler timer.Tick, Sub()
                                    Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
                                    If f Is Nothing Then Return
                                    timer.Dispose()
                                    f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = result.ToString()).PerformClick()
+                                   If after IsNot Nothing Then after()
                                End Sub
         timer.Start()
     End Sub
 
     ''' <summary>Picks file in the next file dialog and clicks its Open/Save button.</summary>
-    Private Shared Sub ChooseFile(ByVal file As String)
+    Private Shared Sub ChooseFile(ByVal file As String, Optional ByVal after As Action = Nothing)
         Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim timer As New Timer With {.Interval = 30}
         AddHandler timer.Tick, Sub()
@@ -45,6 +46,7 @@ Public Class MaintenanceTests
                                    Dim dlg As Object = f.GetType().GetField("owner", flags).GetValue(f)
                                    CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = file
                                    CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+                                   If after IsNot Nothing Then after()
                                End Sub
         timer.Start()
     End Sub
@@ -115,6 +117,27 @@ Public Class MaintenanceTests
         Assert.Equal("ﾔﾏﾀﾞ ﾀﾛｳ", CStr(Sql("SELECT CustomerKana FROM Customer WHERE CustomerNo = 2")))
         Assert.Equal("東京都", CStr(Sql("SELECT Address1 FROM Customer WHERE CustomerNo = 2")))
         dlg.Close()
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BackupToAZipAndRestoreBringsBackTheDataAsItWas()
+        Dim frm As frmMain = OpenMain()
+        frm.utcRhythmSales.SelectedIndex = 6
+        Application.DoEvents()
+        Sql("INSERT INTO Customer (CustomerNo, CustomerName, CustomerKana) VALUES (1, '青木', 'ｱｵｷ')")
+        Dim zip As String = Path.Combine(Path.GetDirectoryName(Path.GetDirectoryName(DataPath.GetDataDirPath().TrimEnd("/"c))), "backup.zip")
+
+        ChooseFile(zip)
+        Answer(DialogResult.OK)
+        frm.btnDataBackup.PerformClick()
+        Assert.True(File.Exists(zip))
+
+        Sql("UPDATE Customer SET CustomerName = '変更後'")
+        Answer(DialogResult.Yes, Sub() ChooseFile(zip, Sub() Answer(DialogResult.OK)))
+        frm.btnDataRestore.PerformClick()
+
+        Assert.Equal("青木", CStr(Sql("SELECT CustomerName FROM Customer")))
         frm.Close()
     End Sub
 End Class
