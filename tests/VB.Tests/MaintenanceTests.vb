@@ -140,4 +140,31 @@ Public Class MaintenanceTests
         Assert.Equal("青木", CStr(Sql("SELECT CustomerName FROM Customer")))
         frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub PostalCodeUpdateReplacesTheTableAndCancelKeepsTheOldRows()
+        Dim frm As frmMain = OpenMain()
+        frm.utcRhythmSales.SelectedIndex = 6
+        Application.DoEvents()
+        Dim csv As String = Path.Combine(Path.GetDirectoryName(Path.GetDirectoryName(DataPath.GetDataDirPath().TrimEnd("/"c))), "KEN_ALL.CSV")
+        Using w As New StreamWriter(csv, False, Text.Encoding.GetEncoding("Shift_JIS"))
+            For i As Integer = 0 To 99999
+                w.WriteLine("01101,""060  "",""{0:0000000}"",""ﾎｯｶｲﾄﾞｳ"",""ｻｯﾎﾟﾛｼﾁｭｳｵｳｸ"",""ｲｶﾆｹｲｻｲｶﾞﾅｲﾊﾞｱｲ"",""北海道"",""札幌市中央区"",""町{0}"",0,0,0,0,0,0", i)
+            Next
+        End Using
+
+        ChooseFile(csv)
+        Answer(DialogResult.OK)
+        frm.btnZipCodeUpdate.PerformClick()
+        Assert.Equal(100000L, CLng(Sql("SELECT COUNT(*) FROM ZipCode")))
+        Assert.Equal("北海道札幌市中央区町42", CStr(Sql("SELECT PrefName || CityName || TownName FROM ZipCode WHERE ZipCode = '0000042'")))
+
+        Sql("DELETE FROM ZipCode WHERE ZipCode <> '0000042'")
+        ChooseFile(csv)
+        OnShown(Of frmProgressBar)(Sub(f) f.btnCancel.PerformClick())
+        Answer(DialogResult.OK)
+        frm.btnZipCodeUpdate.PerformClick()
+        Assert.Equal("町42", CStr(Sql("SELECT group_concat(TownName) FROM ZipCode")))
+        frm.Close()
+    End Sub
 End Class
