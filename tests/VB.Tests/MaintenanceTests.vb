@@ -167,4 +167,18 @@ Public Class MaintenanceTests
         Assert.Equal("町42", CStr(Sql("SELECT group_concat(TownName) FROM ZipCode")))
         frm.Close()
     End Sub
+
+    <Fact>
+    Public Sub ClosingTheMainWindow31DaysAfterTheLastCompactionCompactsAndDatesItToday()
+        Dim frm As frmMain = OpenMain()
+        Sql("INSERT INTO Customer (CustomerNo, CustomerName, CustomerKana) VALUES (1, '青木', 'ｱｵｷ')")
+        Sql("INSERT INTO Control (keyword, [value]) VALUES ('LastCompactDate', '" & Utility.DateToStr8(Today.AddDays(-31)) & "')")
+
+        Answer(DialogResult.OK)
+        frm.Close()
+
+        Assert.Equal(Utility.DateToStr8(Today), CStr(Sql("SELECT [value] FROM Control WHERE keyword = 'LastCompactDate'")))
+        Assert.Equal("青木", CStr(Sql("SELECT CustomerName FROM Customer")))
+        Assert.False(File.Exists(DataPath.GetDataBaseFilePath() & ".tmp"))
+    End Sub
 End Class
