@@ -1,0 +1,76 @@
+Imports System.Linq
+Imports System.Reflection
+Imports ObdeVia.RhythmDB
+Imports ObdeVia.RhythmDB.RhythmDBDataSetTableAdapters
+Imports Xunit
+
+Public Class CustomerTests
+
+    ''' <summary>Main window on a new database holding the given customers (name, kana, home, mobile, office phone).</summary>
+    Private Shared Function OpenWith(ByVal ParamArray customers As String()()) As frmMain
+        NewDatabase()
+        Dim dt As New RhythmDBDataSet.CustomerDataTable
+        For i As Integer = 0 To customers.Length - 1
+            Dim dr As DataRow = dt.NewRow
+            dr("CustomerNo") = i + 1
+            dr("CustomerName") = customers(i)(0)
+            dr("CustomerKana") = customers(i)(1)
+            dr("TelNo") = customers(i)(2)
+            dr("KeitaiNo") = customers(i)(3)
+            dr("OfficeTelNo") = customers(i)(4)
+            dt.Rows.Add(dr)
+        Next
+        Call New CustomerTableAdapter().Update(dt)
+        Dim frm As New frmMain()
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>Clicks the search dock's tab with the given caption on the strip at the window's left edge.</summary>
+    Private Shared Sub FlyOut(ByVal frm As frmMain, ByVal caption As String)
+        Dim strip = frm.Controls.OfType(Of Infragistics.Win.UltraWinDock.UnpinnedTabArea)().First(Function(a) a.Panes.Count > 0)
+        Dim y As Integer = 4
+        For Each pane In strip.Panes
+            If pane.Text = caption Then Exit For
+            y += TextRenderer.MeasureText(pane.Text, strip.Font).Width + 14
+        Next
+        Invoke(strip, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, y + 5, 0))
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Invoke(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, New Object() {e})
+    End Sub
+
+    Private Shared Function Names(ByVal dgv As DataGridView) As String
+        Return String.Join(",", dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("CustomerName").Value)))
+    End Function
+
+    <Fact>
+    Public Sub KanaRowsAndPhoneSearchFindAndOpenCustomers()
+        Dim frm As frmMain = OpenWith({"田中", "ﾀﾅｶ", "03-1234-5678", "", ""}, {"佐藤", "ｻﾄｳ", "", "090-1111-2222", ""}, {"鈴木", "ｽｽﾞｷ", "", "", "06-9999-0000"})
+        frm.utcRhythmSales.SelectedIndex = 1
+        Application.DoEvents()
+        FlyOut(frm, "会員検索")
+        Assert.True(frm.btnMemberSearch_Sa.Visible)
+        frm.btnMemberSearch_Sa.PerformClick()
+        Assert.Equal("佐藤,鈴木", Names(frm.dgvMemberSearch))
+        frm.btnMemberSearch_VU.PerformClick()
+        Assert.Equal("鈴木", Names(frm.dgvMemberSearch))
+        frm.btnMemberSearch_All.PerformClick()
+        Assert.Equal("佐藤,鈴木,田中", Names(frm.dgvMemberSearch))
+        Invoke(frm.dgvMemberSearch, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 2))
+        Assert.Equal("田中", frm.txtMemberName1.Text)
+
+        FlyOut(frm, "電話番号検索")
+        frm.txtTelSearch.Text = "0901111"
+        Assert.Equal("佐藤", Names(frm.dgvTelSearch))
+        Assert.Equal("09011112222", frm.dgvTelSearch.Rows(0).Cells("HitTel").Value)
+        frm.txtTelSearch.Text = "999"
+        Assert.Equal("鈴木", Names(frm.dgvTelSearch))
+        Invoke(frm.dgvTelSearch, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal("鈴木", frm.txtMemberName1.Text)
+        frm.Close()
+    End Sub
+End Class
