@@ -73,4 +73,70 @@ Public Class CustomerTests
         Assert.Equal("鈴木", frm.txtMemberName1.Text)
         frm.Close()
     End Sub
+
+    ''' <summary>Answers the next message box (not frm) with the button that gives result; the box's text goes to said.</summary>
+    Private Shared Sub Answer(ByVal frm As Form, ByVal result As DialogResult, Optional ByVal said As List(Of String) = Nothing)
+        OnShown(Of Form)(Sub(box)
+                             If said IsNot Nothing Then said.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                             box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = result.ToString()).PerformClick()
+                         End Sub, frm)
+    End Sub
+
+    ''' <summary>Text as typed by the user (marked as modified, as typing does).</summary>
+    Private Shared Sub TypeInto(ByVal box As TextBoxBase, ByVal text As String)
+        box.Text = text
+        box.Modified = True
+    End Sub
+
+    <Fact>
+    Public Sub NewEntryIsNumberedAgedSavedAndChangesAreAskedFor()
+        Dim frm As frmMain = OpenWith({"田中", "ﾀﾅｶ", "", "", ""})
+        frm.utcRhythmSales.SelectedIndex = 1
+        Application.DoEvents()
+        frm.btnTab1NewEntry.PerformClick()
+        frm.txtMemberNo1.Focus()
+        Assert.Equal("2", frm.txtMemberNo1.Text)
+        Dim said As New List(Of String)
+        Answer(frm, DialogResult.OK, said)
+        TypeInto(frm.txtMemberNo1, "1")
+        frm.txtMemberName1.Focus()
+        Application.DoEvents()
+        Assert.Equal("入力された顧客№は既に使用されています。", said.Single())
+        TypeInto(frm.txtMemberNo1, "7")
+        TypeInto(frm.txtMemberName1, "山田")
+        TypeInto(frm.txtMemberKana1, "ﾔﾏﾀﾞ")
+        frm.cboBirthday_Year.Text = "1980"
+        frm.cboBirthday_Month.Text = "4"
+        frm.cboBirthday_Day.Text = "5"
+        frm.cboBirthday_Day.Focus()
+        frm.txtMemberName1.Focus()
+        Application.DoEvents()
+        Assert.Equal(CStr(Utility.CalcAge(#4/5/1980#)), Find(Of TextBox)(frm, "txtAge").Text)
+        Assert.Equal("おひつじ", frm.cboHoroscope.Text)
+        Answer(frm, DialogResult.Yes, said)
+        frm.btnTab1Save.PerformClick()
+        Assert.Equal("田中,山田", Names(frm.dgvMemberSearch))
+        Assert.Equal("7", frm.txtMemberNo1.Text)
+
+        TypeInto(frm.txtMemberName1, "山田花子")
+        Answer(frm, DialogResult.Cancel, said)
+        frm.utcRhythmSales.SelectedIndex = 2
+        Application.DoEvents()
+        Assert.Equal(1, frm.utcRhythmSales.SelectedIndex)
+        Answer(frm, DialogResult.No, said)
+        frm.utcRhythmSales.SelectedIndex = 2
+        Application.DoEvents()
+        Assert.Equal(2, frm.utcRhythmSales.SelectedIndex)
+        Assert.Equal("山田", frm.txtMemberName1.Text)
+        frm.utcRhythmSales.SelectedIndex = 1
+        Application.DoEvents()
+        TypeInto(frm.txtMemberName1, "山田花子")
+        Answer(frm, DialogResult.Cancel, said)
+        frm.Close()
+        Application.DoEvents()
+        Assert.True(frm.Visible)
+        Answer(frm, DialogResult.No, said)
+        frm.Close()
+        Assert.False(frm.Visible)
+    End Sub
 End Class
