@@ -139,4 +139,40 @@ Public Class CustomerTests
         frm.Close()
         Assert.False(frm.Visible)
     End Sub
+
+    <Fact>
+    Public Sub TheFreeEditionTakesThirtyCustomersAndNoMore()
+        NewDatabase()
+        Dim dt As New RhythmDBDataSet.CustomerDataTable
+        For i As Integer = 1 To 29
+            Dim dr As DataRow = dt.NewRow
+            dr("CustomerNo") = i
+            dr("CustomerName") = "顧客" & i
+            dr("CustomerKana") = "ｺｷｬｸ"
+            dt.Rows.Add(dr)
+        Next
+        Call New CustomerTableAdapter().Update(dt)
+        Call New ControlTableAdapter().UpdateQuery("店", "OwnerName")
+        Dim serial As New frmInputProductSerial()
+        serial.Show()
+        Application.DoEvents()
+        Answer(serial, DialogResult.OK)
+        serial.btnTestUse.PerformClick()
+        Application.DoEvents()
+        Dim frm As frmMain = Application.OpenForms.OfType(Of frmMain)().Last()
+        frm.utcRhythmSales.SelectedIndex = 1
+        Application.DoEvents()
+        Assert.True(frm.btnTab1NewEntry.Enabled)
+        frm.btnTab1NewEntry.PerformClick()
+        frm.txtMemberNo1.Focus()
+        TypeInto(frm.txtMemberName1, "三十番")
+        TypeInto(frm.txtMemberKana1, "ｻﾝｼﾞｭｳ")
+        Answer(frm, DialogResult.Yes)
+        frm.btnTab1Save.PerformClick()
+        Assert.Equal("30", frm.txtMemberNo1.Text)
+        Assert.False(frm.btnTab1NewEntry.Enabled)
+        frm.btnTab1NewEntry.PerformClick()
+        Assert.Equal("三十番", frm.txtMemberName1.Text)
+        frm.Close()
+    End Sub
 End Class
