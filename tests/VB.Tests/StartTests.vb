@@ -1,0 +1,90 @@
+Imports System.Data.Common
+Imports System.Linq
+Imports ObdeVia.RhythmDB
+Imports ObdeVia.RhythmDB.RhythmDBDataSetTableAdapters
+Imports Xunit
+
+Public Class StartTests
+
+    Private Shared Function Stored(ByVal keyword As String) As Object
+        Return New ControlTableAdapter().GetDataByKeyword(keyword).Rows(0)("value")
+    End Function
+
+    Private Shared Function Names(ByVal nameDiv As Byte) As String()
+        Dim dt As New RhythmDBDataSet.NameSettingDataTable
+        Dim adp As New NameSettingTableAdapter()
+        adp.FillByNameDiv(dt, nameDiv)
+        Return dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("NameStr"))).ToArray()
+    End Function
+
+    ''' <summary>Adds a name to the page's list (the table its grid edits).</summary>
+    Private Shared Sub AddName(ByVal f As frmRegOwnerInfo, ByVal name As String)
+        Dim dt As DataTable = CType(f.dgvNameList.DataSource, DataTable)
+        Dim row As DataRow = dt.NewRow()
+        row("NameStr") = name
+        dt.Rows.Add(row)
+    End Sub
+
+    <Fact>
+    Public Sub WrongProductIdRefusedThenFreeEditionOwnerWizardAndMainWindow()
+        NewDatabase()
+        Using cn As DbConnection = New ZipCodeTableAdapter().Connection, cmd As DbCommand = cn.CreateCommand()
+            cn.Open()
+            cmd.CommandText = "INSERT INTO ZipCode VALUES ('1000001', '東京都', '千代田区', '千代田')"
+            cmd.ExecuteNonQuery()
+        End Using
+
+        Dim frm As New frmInputProductSerial()
+        frm.Show()
+        Application.DoEvents()
+        For Each name In {"txtSerialPart1", "txtSerialPart2", "txtSerialPart3", "txtSerialPart4", "txtSerialPart5"}
+            Find(Of TextBox)(frm, name).Text = "AAAAA"
+        Next
+        Assert.True(ClickExpectingMessage(frm, "cmdOK"))
+        Assert.True(frm.Visible)
+        Assert.Equal(DBNull.Value, Stored("ProductID_DB"))
+        Find(Of TextBox)(frm, "txtSerialPart5").Text = ""
+
+        OnShown(Of Form)(Sub(box) box.DialogResult = DialogResult.OK, frm)
+        Find(Of Button)(frm, "btnTestUse").PerformClick()
+        Application.DoEvents()
+        Assert.NotEqual(DBNull.Value, Stored("InstallDate_DB"))
+        Dim wiz As frmRegOwnerInfo = Application.OpenForms.OfType(Of frmRegOwnerInfo)().Single()
+
+        wiz.txtOwnerName.Text = "山田太郎"
+        wiz.txtOwnerName.Modified = True
+        Dim zip As TextBox = Find(Of TextBox)(wiz, "txtOwnerZipCode")
+        zip.Text = "100-0001"
+        zip.Modified = True
+        wiz.btnSearch_OwnerZipCode.PerformClick()
+        Assert.Equal("千代田区千代田", wiz.txtOwnerAddress2.Text)
+        wiz.cmdNext.PerformClick()
+
+        AddName(wiz, "会社員")
+        wiz.cmdNext.PerformClick()
+        AddName(wiz, "チラシ")
+        wiz.cmdNext.PerformClick()
+        AddName(wiz, "好きな色")
+        wiz.cmdNext.PerformClick()
+        wiz.cboItemSelect.SelectedIndex = 0
+        AddName(wiz, "赤")
+        wiz.cmdNext.PerformClick()
+        AddName(wiz, "常連")
+        OnShown(Of Form)(Sub(box) box.Close(), wiz)
+        wiz.cmdNext.PerformClick()
+        Application.DoEvents()
+
+        Assert.Equal("山田太郎", Stored("OwnerName"))
+        Assert.Equal("100-0001", Stored("OwnerZipCode"))
+        Assert.Equal("東京都", Stored("OwnerAddress1"))
+        Assert.Equal("千代田区千代田", Stored("OwnerAddress2"))
+        Assert.Equal({"会社員"}, Names(1))
+        Assert.Equal({"チラシ"}, Names(2))
+        Assert.Equal({"好きな色"}, Names(20))
+        Assert.Equal({"赤"}, Names(21))
+        Assert.Equal({"常連"}, Names(3))
+        Dim main As frmMain = Application.OpenForms.OfType(Of frmMain)().Single()
+        Assert.True(main.Visible)
+        main.Close()
+    End Sub
+End Class
