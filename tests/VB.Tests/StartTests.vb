@@ -1,5 +1,6 @@
 Imports System.Data.Common
 Imports System.Linq
+Imports ObdeVia.Rhythm.Shared
 Imports ObdeVia.RhythmDB
 Imports ObdeVia.RhythmDB.RhythmDBDataSetTableAdapters
 Imports Xunit
@@ -35,6 +36,9 @@ Public Class StartTests
         End Using
 
         Dim frm As New frmInputProductSerial()
+        ' The start form takes over the process's exception handling; give it back to the test run.
+        RemoveHandler Application.ThreadException, AddressOf frmInputProductSerial.Application_ThreadException
+        RemoveHandler AppDomain.CurrentDomain.UnhandledException, AddressOf frmInputProductSerial.Application_UnhandledException
         frm.Show()
         Application.DoEvents()
         For Each name In {"txtSerialPart1", "txtSerialPart2", "txtSerialPart3", "txtSerialPart4", "txtSerialPart5"}
@@ -86,5 +90,49 @@ Public Class StartTests
         Dim main As frmMain = Application.OpenForms.OfType(Of frmMain)().Single()
         Assert.True(main.Visible)
         main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PasswordSetOnOwnerTabIsAskedAtNextStartAndDeletedAfterSecretAnswer()
+        Dim frm As frmMain = OpenMain()
+        frm.utcRhythmSales.SelectedIndex = 0
+        Application.DoEvents()
+        OnShown(Of frmPasswordSetting)(Sub(f)
+                                          Find(Of RadioButton)(f, "rdoUsePassword").Checked = True
+                                          Find(Of TextBox)(f, "txtPasswd").Text = "secret123"
+                                          Find(Of TextBox)(f, "txtPasswdConfirm").Text = "secret123"
+                                          Find(Of TextBox)(f, "txtAnswer").Text = "tama"
+                                          Find(Of Button)(f, "btnOK").PerformClick()
+                                      End Sub)
+        frm.btnPasswdSetting.PerformClick()
+        frm.Close()
+        Dim hash As Object = Stored("Password")
+        Assert.Equal(BitConverter.ToString(New Security.Cryptography.MD5CryptoServiceProvider().ComputeHash(Text.Encoding.ASCII.GetBytes("secret123"))), hash)
+
+        Dim refused As Boolean
+        OnShown(Of frmPasswordAuth)(Sub(f)
+                                       Find(Of TextBox)(f, "txtPasswd").Text = "wrong"
+                                       refused = ClickExpectingMessage(f, "btnOK") AndAlso f.Visible
+                                       Find(Of TextBox)(f, "txtPasswd").Text = "secret123"
+                                       Find(Of Button)(f, "btnOK").PerformClick()
+                                   End Sub)
+        frm = New frmMain()
+        frm.Show()
+        Application.DoEvents()
+        Assert.True(refused)
+        Assert.True(frm.Visible)
+        frm.Close()
+        Assert.Equal(hash, Stored("Password"))
+
+        OnShown(Of frmPasswordAuth)(Sub(f)
+                                       Find(Of TextBox)(f, "txtAnswer").Text = "tama"
+                                       Find(Of Button)(f, "btnDelete").PerformClick()
+                                   End Sub)
+        frm = New frmMain()
+        frm.Show()
+        Application.DoEvents()
+        Assert.True(frm.Visible)
+        frm.Close()
+        Assert.Equal({"", "", ""}, {Stored("Password"), Stored("SecQuestion"), Stored("SecAnswer")})
     End Sub
 End Class
