@@ -312,6 +312,7 @@ Public Class frmHistoryMemo
         End If
         ' When the form is shown modally, setting DialogResult also ends the dialog after the
         ' current handler returns. It is set only after validation passes.
+        Me.m_blnFormClosing = True
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Me.m_dtmHistoryDate = CDate(Me.udtHistoryDate.Value)

@@ -1,0 +1,124 @@
+Imports System.Linq
+Imports ObdeVia.RhythmDB
+Imports Xunit
+
+Public Class HistoryAndLabelTests
+
+    ''' <summary>Answers Yes to the next message box.</summary>
+    Private Shared Sub AnswerYes(ByVal frm As frmMain)
+        OnShown(Of Form)(Sub(box) box.DialogResult = DialogResult.Yes, frm)
+    End Sub
+
+    ''' <summary>Puts text into a box as typing does (typed text marks the box modified).</summary>
+    Private Shared Sub TypeIn(ByVal box As TextBox, ByVal text As String)
+        box.Text = text
+        box.Modified = True
+    End Sub
+
+    ''' <summary>Registers a new customer on the basic-data tab, as a user would.</summary>
+    Private Shared Sub SaveCustomer(ByVal frm As frmMain, ByVal name As String, ByVal kana As String)
+        frm.utcRhythmSales.SelectedIndex = 1
+        Application.DoEvents()
+        frm.btnTab1NewEntry.PerformClick()
+        TypeIn(frm.txtMemberName1, name)
+        TypeIn(frm.txtMemberKana1, kana)
+        TypeIn(frm.txtMemberNo1, "1")
+        AnswerYes(frm)
+        frm.btnTab1Save.PerformClick()
+    End Sub
+
+    ''' <summary>Fills the memo dialog when it appears and presses 登録.</summary>
+    Private Shared Sub EnterMemo(ByVal day As Date, ByVal subject As String, ByVal detail As String, Optional ByVal file As String = Nothing)
+        OnShown(Of frmHistoryMemo)(Sub(f)
+                                       f.udtHistoryDate.Value = day
+                                       f.txtSubject.Text = subject
+                                       f.txtBody.Text = detail
+                                       If file IsNot Nothing Then f.FilePath = file
+                                       f.txtSubject.Modified = True
+                                       f.btnEntryItem.PerformClick()
+                                   End Sub)
+    End Sub
+
+    Private Shared Function NoteTitles(ByVal frm As frmMain) As String()
+        Return frm.dgvMemberNote.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("NoteTitle").Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub HistoryMemosAreAddedEditedOpenedMailedSavedDeletedAndPrinted()
+        Dim frm As frmMain = OpenMain()
+        SaveCustomer(frm, "山田太郎", "ﾔﾏﾀﾞﾀﾛｳ")
+        frm.utcRhythmSales.SelectedIndex = 3
+        Application.DoEvents()
+
+        ' Two memos: one with a linked file, a few days back, and one today.
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllText(file, "x")
+        Dim earlier As Date = Date.Today.AddDays(-3)
+        EnterMemo(earlier, "初回来店", "カット", file)
+        frm.btnInputHistoryMemo.PerformClick()
+        EnterMemo(Date.Today, "電話", "予約")
+        frm.btnInputHistoryMemo.PerformClick()
+        Assert.Equal({"初回来店", "電話"}, NoteTitles(frm))
+        Assert.Equal(Infragistics.Win.DefaultableBoolean.True, frm.uclRhythmSales1.GetDayLook(earlier, False).Appearance.FontData.Bold)
+        Assert.Equal(Drawing.Color.Red, frm.uclRhythmSales1.GetDayLook(Date.Today, False).Appearance.ForeColor)
+
+        ' Edit today's memo from the context menu.
+        OnShown(Of frmHistoryMemo)(Sub(f)
+                                       f.txtSubject.Text = "電話予約"
+                                       f.txtSubject.Modified = True
+                                       f.btnEntryItem.PerformClick()
+                                   End Sub)
+        frm.cnsMemberNoteModify.PerformClick()
+        Assert.Equal({"初回来店", "電話予約"}, NoteTitles(frm))
+
+        ' Save; the memos are in the database.
+        AnswerYes(frm)
+        frm.btnTab4Save.PerformClick()
+        Dim notes As New RhythmDBDataSet.CustomerNoteDataTable
+        Dim adp As New RhythmDBDataSetTableAdapters.CustomerNoteTableAdapter
+        Dim id As Integer = CInt(frm.dgvMemberNote.Rows(0).Cells("CustomerID").Value)
+        adp.FillByCustomerID(notes, id)
+        Assert.Equal({"初回来店", "電話予約"}, notes.Select("", "LineNo").Select(Function(r) CStr(r("NoteTitle"))).ToArray())
+
+        ' A click on the earlier day in the calendar selects its memo; its file goes to the desktop.
+        Dim cal As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti = Find(Of Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti)(frm, "umvmRecordCalender")
+        Dim cell As Drawing.Point = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height)
+                             Let d = cal.GetDayFromPoint(New Drawing.Point(x, y)) Where d IsNot Nothing AndAlso d.Date = earlier
+                             Select New Drawing.Point(x, y)).First()
+        cal.GetDayFromPoint(cell).Activated = True
+        Assert.Equal("初回来店", CStr(frm.dgvMemberNote.SelectedRows(0).Cells("NoteTitle").Value))
+        Assert.Equal("カット", frm.txtMemberNoteDetails.Text)
+        Dim clicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        clicked.Invoke(frm.lnkMemoFilePath, {New LinkLabelLinkClickedEventArgs(frm.lnkMemoFilePath.Links(0))})
+        Assert.Equal(file, Opened().Trim())
+
+        ' Mail the memo.
+        frm.btnMemoMail.PerformClick()
+        Dim mail As String = Opened()
+        Assert.StartsWith("mailto:?subject=山田太郎 様のメモ&body=日付: " & earlier.ToString("yyyy/MM/dd"), mail)
+        Assert.Contains("カット", mail)
+
+        ' Print the memos: the report viewer under MDIParent shows their texts.
+        frm.btnMemoReport.PerformClick()
+        Application.DoEvents()
+        Dim print As frmPrintMemo = Application.OpenForms.OfType(Of frmPrintMemo)().First()
+        print.btnPrint.PerformClick()
+        Application.DoEvents()
+        Dim report As frmReport = Application.OpenForms.OfType(Of frmReport)().First()
+        Assert.Equal("MDIParent", report.MdiParent.Name)
+        Dim texts As String() = report.Viewer.Document.Pages.SelectMany(Function(p) p.Items).Select(Function(i) i.Text).ToArray()
+        Assert.Contains("電話予約", texts)
+        Assert.Contains("カット", texts)
+        Assert.Contains(earlier.ToString("yyyy/MM/dd"), texts)
+        report.MdiParent.Close()
+
+        ' Delete the first memo and save.
+        frm.dgvMemberNote.Rows(0).Cells("Delete").Value = True
+        AnswerYes(frm)
+        frm.btnTab4Save.PerformClick()
+        adp.FillByCustomerID(notes, id)
+        Assert.Equal({"電話予約"}, notes.Select().Select(Function(r) CStr(r("NoteTitle"))).ToArray())
+        frm.Close()
+    End Sub
+End Class
+
