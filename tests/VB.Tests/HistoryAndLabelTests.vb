@@ -16,13 +16,14 @@ Public Class HistoryAndLabelTests
     End Sub
 
     ''' <summary>Registers a new customer on the basic-data tab, as a user would.</summary>
-    Private Shared Sub SaveCustomer(ByVal frm As frmMain, ByVal name As String, ByVal kana As String)
+    Private Shared Sub SaveCustomer(ByVal frm As frmMain, ByVal name As String, ByVal kana As String, Optional ByVal no As String = "1", Optional ByVal fill As Action = Nothing)
         frm.utcRhythmSales.SelectedIndex = 1
         Application.DoEvents()
         frm.btnTab1NewEntry.PerformClick()
         TypeIn(frm.txtMemberName1, name)
         TypeIn(frm.txtMemberKana1, kana)
-        TypeIn(frm.txtMemberNo1, "1")
+        TypeIn(frm.txtMemberNo1, no)
+        If fill IsNot Nothing Then fill()
         AnswerYes(frm)
         frm.btnTab1Save.PerformClick()
     End Sub
@@ -120,5 +121,54 @@ Public Class HistoryAndLabelTests
         Assert.Equal({"電話予約"}, notes.Select().Select(Function(r) CStr(r("NoteTitle"))).ToArray())
         frm.Close()
     End Sub
-End Class
 
+    <Fact>
+    Public Sub AddressLabelsPrintTheExtractedCustomersAtHomeOrOffice()
+        Dim frm As frmMain = OpenMain()
+        ' Three customers: labels to home, to office, and none.
+        Dim sendTo = Sub(index As Integer)
+                         frm.utcRhythmSales.SelectedIndex = 2
+                         Application.DoEvents()
+                         frm.cboAddressLabel.SelectedIndex = index
+                         AnswerYes(frm)
+                         frm.btnTab2Save.PerformClick()
+                     End Sub
+        SaveCustomer(frm, "山田太郎", "ﾔﾏﾀﾞﾀﾛｳ", "1", Sub()
+                                                       TypeIn(frm.txtZipCode, "123-4567")
+                                                       frm.cboAddress1.Text = "東京都"
+                                                       TypeIn(frm.txtAddress2, "千代田区")
+                                                       TypeIn(frm.txtAddress3, "1-1")
+                                                   End Sub)
+        sendTo(2)
+        SaveCustomer(frm, "鈴木花子", "ｽｽﾞｷﾊﾅｺ", "2", Sub()
+                                                       TypeIn(frm.txtZipCode, "111-1111")
+                                                       TypeIn(frm.txtOfficeName, "鈴木商事")
+                                                       TypeIn(frm.txtOfficeZipCode, "765-4321")
+                                                       frm.cboOfficeAddress1.Text = "大阪府"
+                                                       TypeIn(Find(Of TextBox)(frm, "txtOfficeAddress2"), "北区")
+                                                       TypeIn(frm.txtOfficeAddress3, "2-2")
+                                                   End Sub)
+        sendTo(3)
+        SaveCustomer(frm, "佐藤一郎", "ｻﾄｳｲﾁﾛｳ", "3")
+        sendTo(1)
+
+        frm.utcRhythmSales.SelectedIndex = 4
+        Application.DoEvents()
+        frm.btnPrintLabel.PerformClick()
+        Application.DoEvents()
+        Dim report As frmReport = Application.OpenForms.OfType(Of frmReport)().First()
+        Assert.Equal("MDIParent", report.MdiParent.Name)
+        Dim texts As String() = report.Viewer.Document.Pages.SelectMany(Function(p) p.Items).Select(Function(i) i.Text).ToArray()
+        Assert.Contains("山田太郎 様", texts)
+        Assert.Contains("１２３－４５６７", texts)
+        Assert.Contains("東京都千代田区1-1", texts)
+        Assert.Contains("鈴木花子 様", texts)
+        Assert.Contains("７６５－４３２１", texts)
+        Assert.Contains("大阪府北区2-2", texts)
+        Assert.Contains("鈴木商事", texts)
+        Assert.DoesNotContain("１１１－１１１１", texts)
+        Assert.DoesNotContain("佐藤一郎 様", texts)
+        report.MdiParent.Close()
+        frm.Close()
+    End Sub
+End Class
