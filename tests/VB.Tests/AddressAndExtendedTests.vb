@@ -1,6 +1,7 @@
 Imports System.Data.Common
 Imports System.Drawing
 Imports System.IO
+Imports System.Linq
 Imports ObdeVia.RhythmDB
 Imports ObdeVia.RhythmDB.RhythmDBDataSetTableAdapters
 Imports Xunit
@@ -97,6 +98,102 @@ Public Class AddressAndExtendedTests
         frm.btnMail2.PerformClick()
         Assert.Equal("mailto:b@example.jp", Opened().Trim())
 
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>Answers the next message box over frm with its first button (Yes or OK).</summary>
+    Private Shared Sub AnswerYes(ByVal frm As Form)
+        OnShown(Of Form)(Sub(m)
+                             m.Controls.OfType(Of Button)().First().PerformClick()
+                         End Sub, frm)
+    End Sub
+
+    ''' <summary>In the retouch dialog: opens the file, turns it right, and takes the result.</summary>
+    Private Shared Sub RetouchWith(ByVal file As String)
+        Dim timer As New Timer With {.Interval = 30}
+        AddHandler timer.Tick, Sub()
+                                   Dim dlg As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.Text = "画像ファイルを開く")
+                                   If dlg Is Nothing Then Return
+                                   timer.Dispose()
+                                   OnShown(Of frmImageRetouch)(Sub(f)
+                                                                   f.imgRetouch.btnRightTurn.PerformClick()
+                                                                   f.btnOk.PerformClick()
+                                                               End Sub)
+                                   dlg.Controls.OfType(Of ComboBox)().Where(Function(c) c.Text = "").First().Text = file
+                                   dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub ExtendedDataAndPhotosAreSavedAndShownAgain()
+        NewDatabase()
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
+        names.Rows.Add(20, 1, "きっかけ")
+        names.Rows.Add(21, 1, "紹介")
+        names.Rows.Add(21, 2, "広告")
+        names.Rows.Add(2, 1, "新聞")
+        names.Rows.Add(2, 2, "雑誌")
+        Dim adpNames As New NameSettingTableAdapter
+        adpNames.Update(names)
+        Dim png As String = Path.Combine(Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".png")
+        Using bmp As New Bitmap(40, 20)
+            Graphics.FromImage(bmp).Clear(Color.Red)
+            bmp.Save(png, Imaging.ImageFormat.Png)
+        End Using
+
+        Dim frm As New frmMain()
+        frm.Show()
+        Application.DoEvents()
+        frm.utcRhythmSales.SelectedIndex = 1
+        Application.DoEvents()
+        frm.btnTab1NewEntry.PerformClick()
+        frm.txtMemberName1.Text = "山田 花子"
+        frm.txtMemberName1.Modified = True
+        frm.txtMemberKana1.Text = "ﾔﾏﾀﾞ ﾊﾅｺ"
+        frm.txtMemberKana1.Modified = True
+        frm.txtMemberNo1.Text = "1"
+        frm.txtMemberNo1.Modified = True
+        AnswerYes(frm)
+        frm.btnTab1Save.PerformClick()
+
+        frm.utcRhythmSales.SelectedIndex = 2
+        Application.DoEvents()
+        frm.cboAnniversary_Year1.Text = "2020"
+        frm.cboAnniversary_Month1.Text = "4"
+        frm.cboAnniversary_Day1.Text = "1"
+        frm.txtlblAnniversary1.Text = "結婚記念日"
+        frm.txtlblAnniversary1.Modified = True
+        frm.cboUnquete1.SelectedValue = CByte(2)
+        frm.cboMedia.SelectedValue = CByte(1)
+        frm.cboAddressLabel.SelectedIndex = 2
+        Dim label As String = frm.cboAddressLabel.Text
+        RetouchWith(png)
+        frm.picPhoto1.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.picPhoto1, {EventArgs.Empty})
+        AnswerYes(frm)
+        frm.btnTab2Save.PerformClick()
+        Dim photo As String = Path.Combine(DataPath.GetDataPicDirPath(), "1-1.jpg")
+        Assert.True(File.Exists(photo))
+        frm.Dispose()
+
+        frm = New frmMain()
+        frm.Show()
+        Application.DoEvents()
+        frm.utcRhythmSales.SelectedIndex = 2
+        Application.DoEvents()
+        frm.dgvMemberSearch.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.dgvMemberSearch, {New DataGridViewCellEventArgs(0, 0)})
+        Assert.Equal("2020", frm.cboAnniversary_Year1.Text)
+        Assert.Equal("結婚記念日", frm.txtlblAnniversary1.Text)
+        Assert.Equal("広告", frm.cboUnquete1.Text)
+        Assert.Equal("新聞", frm.cboMedia.Text)
+        Assert.Equal(label, frm.cboAddressLabel.Text)
+        Assert.Equal(New Size(10, 20), frm.picPhoto1.Image.Size)
+
+        frm.btnPhoto1Del.PerformClick()
+        AnswerYes(frm)
+        frm.btnTab2Save.PerformClick()
+        Assert.Null(frm.picPhoto1.Image)
+        Assert.False(File.Exists(photo))
         frm.Dispose()
     End Sub
 End Class
