@@ -108,15 +108,28 @@ Public Class AddressAndExtendedTests
                          End Sub, frm)
     End Sub
 
-    ''' <summary>In the retouch dialog: opens the file, turns it right, and takes the result.</summary>
-    Private Shared Sub RetouchWith(ByVal file As String)
+    ''' <summary>
+    ''' In the retouch dialog: opens the file; with trim, turns it right and trims it to the upper half
+    ''' by a drag on the picture; takes the result.
+    ''' </summary>
+    Private Shared Sub RetouchWith(ByVal file As String, ByVal trim As Boolean)
         Dim timer As New Timer With {.Interval = 30}
         AddHandler timer.Tick, Sub()
                                    Dim dlg As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.Text = "画像ファイルを開く")
                                    If dlg Is Nothing Then Return
                                    timer.Dispose()
                                    OnShown(Of frmImageRetouch)(Sub(f)
-                                                                   f.imgRetouch.btnRightTurn.PerformClick()
+                                                                   If trim Then
+                                                                       Dim r As ImageRetouch = f.imgRetouch
+                                                                       r.btnRightTurn.PerformClick()
+                                                                       r.btnSelectRange.PerformClick()
+                                                                       Dim pic As PictureBox = r.picWorkingImage
+                                                                       For Each m As String In {"OnMouseDown", "OnMouseMove", "OnMouseUp"}
+                                                                           Dim at As Point = If(m = "OnMouseDown", Point.Empty, New Point(pic.Width, pic.Height \ 2))
+                                                                           GetType(Control).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pic, {New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0)})
+                                                                       Next
+                                                                       r.btnTrimming.PerformClick()
+                                                                   End If
                                                                    f.btnOk.PerformClick()
                                                                End Sub)
                                    dlg.Controls.OfType(Of ComboBox)().Where(Function(c) c.Text = "").First().Text = file
@@ -168,12 +181,15 @@ Public Class AddressAndExtendedTests
         frm.cboMedia.SelectedValue = CByte(1)
         frm.cboAddressLabel.SelectedIndex = 2
         Dim label As String = frm.cboAddressLabel.Text
-        RetouchWith(png)
-        frm.picPhoto1.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.picPhoto1, {EventArgs.Empty})
+        For Each pic As PictureBox In {frm.picPhoto1, frm.picPhoto2}
+            RetouchWith(png, pic Is frm.picPhoto1)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pic, {EventArgs.Empty})
+        Next
         AnswerYes(frm)
         frm.btnTab2Save.PerformClick()
         Dim photo As String = Path.Combine(DataPath.GetDataPicDirPath(), "1-1.jpg")
         Assert.True(File.Exists(photo))
+        Assert.True(File.Exists(Path.Combine(DataPath.GetDataPicDirPath(), "1-2.jpg")))
         frm.Dispose()
 
         frm = New frmMain()
@@ -187,7 +203,8 @@ Public Class AddressAndExtendedTests
         Assert.Equal("広告", frm.cboUnquete1.Text)
         Assert.Equal("新聞", frm.cboMedia.Text)
         Assert.Equal(label, frm.cboAddressLabel.Text)
-        Assert.Equal(New Size(10, 20), frm.picPhoto1.Image.Size)
+        Assert.Equal(New Size(10, 10), frm.picPhoto1.Image.Size)
+        Assert.Equal(New Size(40, 20), frm.picPhoto2.Image.Size)
 
         frm.btnPhoto1Del.PerformClick()
         AnswerYes(frm)
