@@ -1,4 +1,5 @@
 Imports ObdeVia.RhythmDB
+Imports System.Linq
 Imports Xunit
 
 Public Class ExtractAndSettingsTests
@@ -27,6 +28,39 @@ Public Class ExtractAndSettingsTests
         Dim control As New RhythmDBDataSetTableAdapters.ControlTableAdapter
         Assert.Equal(0, control.GetDataByKeyword("ProductID_DB").Select("value IS NOT NULL").Length)
         again.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ANameEditedInTheOccupationListIsSavedAndOfferedOnTheBasicDataTab()
+        NewDatabase()
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
+        names.Rows.Add(1, 1, "自営業")
+        names.Rows.Add(1, 2, "学生")
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().Update(names)
+        Dim frm As New frmMain()
+        frm.Show()
+        frm.utcRhythmSales.SelectedIndex = 5
+        Application.DoEvents()
+        frm.btnSelectOccupation.PerformClick()
+        Dim grid As DataGridView = frm.dgvNameList
+        grid.Focus()
+        grid.CurrentCell = grid.Rows(0).Cells("NameStr")
+        grid.BeginEdit(False)
+        grid.EditingControl.Text = "会社員"
+        grid.NotifyCurrentCellDirty(True)
+        grid.EndEdit()
+        Application.DoEvents()
+        OnShown(Of Form)(Sub(box) box.Controls.OfType(Of Button)().First(Function(b) b.Text = "Yes").PerformClick(), frm)
+        grid.CurrentCell = grid.Rows(1).Cells("NameStr")
+        frm.btnMasterSave.Focus()
+        frm.btnMasterSave.PerformClick()
+        Application.DoEvents()
+
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 1)
+        Assert.Equal(2, names.Rows.Count)
+        Assert.Equal("会社員", names.Rows(0)("NameStr"))
+        Assert.Contains("会社員", frm.cboOccupation.Items.Cast(Of Object)().Select(Function(x) frm.cboOccupation.GetItemText(x)))
+        frm.Close()
     End Sub
 
     <Fact>
