@@ -91,19 +91,19 @@ Partial Public Class frmMain
             ' lookup throws.
             Dim colPcMail As New DataGridViewLinkColumn
             colPcMail.Name = "PcMail"
-            colPcMail.VisitedLinkColor = Color.DeepPink
             colPcMail.DataPropertyName = dt.Columns("MailAddress1").ColumnName
             ' Automatic sort mode lets the added link columns sort on header click like the bound
             ' columns.
             colPcMail.SortMode = DataGridViewColumnSortMode.Automatic
             frm.dgvExtract.Columns.Add(colPcMail)
+            colPcMail.VisitedLinkColor = Color.DeepPink
 
             Dim colMobMail As New DataGridViewLinkColumn
             colMobMail.Name = "MobMail"
-            colMobMail.VisitedLinkColor = Color.DeepPink
             colMobMail.DataPropertyName = dt.Columns("MailAddress2").ColumnName
             colMobMail.SortMode = DataGridViewColumnSortMode.Automatic
             frm.dgvExtract.Columns.Add(colMobMail)
+            colMobMail.VisitedLinkColor = Color.DeepPink
 
             'チェックボックス列の追加
             Dim colPcMailCheck As New DataGridViewCheckBoxColumn
@@ -118,10 +118,10 @@ Partial Public Class frmMain
 
             Dim colURL As New DataGridViewLinkColumn
             colURL.Name = "URL"
-            colURL.VisitedLinkColor = Color.DeepPink
             colURL.DataPropertyName = dt.Columns("OfficeURL").ColumnName
             colURL.SortMode = DataGridViewColumnSortMode.Automatic
             frm.dgvExtract.Columns.Add(colURL)
+            colURL.VisitedLinkColor = Color.DeepPink
 
             ' The blocks below set DisplayIndex in turn through index, so the order of the blocks
             ' is the on-screen column order. Inserting or moving a block shifts every column after

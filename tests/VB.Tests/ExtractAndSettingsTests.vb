@@ -31,6 +31,45 @@ Public Class ExtractAndSettingsTests
     End Sub
 
     <Fact>
+    Public Sub ExtractionListsTheCustomersAndMailsThemAll()
+        NewDatabase()
+        Dim customers As New RhythmDBDataSet.CustomerDataTable
+        For Each mail As String In {"aoki@example.jp", "inoue@example.jp"}
+            Dim row As RhythmDBDataSet.CustomerRow = CType(customers.NewRow, RhythmDBDataSet.CustomerRow)
+            row.CustomerName = mail
+            row.CustomerKana = "ｱ"
+            row.MailAddress1 = mail
+            customers.Rows.Add(row)
+        Next
+        Call New RhythmDBDataSetTableAdapters.CustomerTableAdapter().Update(customers)
+        Dim frm As New frmMain()
+        frm.Show()
+        frm.utcRhythmSales.SelectedIndex = 4
+        Application.DoEvents()
+        frm.chkPCMailAddress.Checked = True
+        Dim rows As Integer = 0
+        OnShown(Of frmDataExtract)(Sub(result)
+                                       rows = result.dgvExtract.Rows.Count
+                                       result.btnMail1AllCheck.PerformClick()
+                                       Dim warning As New Timer With {.Interval = 30, .Enabled = True}
+                                       AddHandler warning.Tick, Sub()
+                                                                    Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                                                    If box Is Nothing Then Return
+                                                                    warning.Dispose()
+                                                                    box.Close()
+                                                                End Sub
+                                       result.btnSendMail.PerformClick()
+                                       result.Close()
+                                   End Sub)
+        frm.btnTab7Extract.PerformClick()
+        Assert.Equal(2, rows)
+        Dim handed As String = Opened()
+        Assert.StartsWith("mailto:", handed)
+        Assert.Contains("bcc=aoki@example.jp;inoue@example.jp;", handed)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub ANameEditedInTheOccupationListIsSavedAndOfferedOnTheBasicDataTab()
         NewDatabase()
         Dim names As New RhythmDBDataSet.NameSettingDataTable
