@@ -73,6 +73,8 @@ Partial Public Class frmMain
             Dim frm As New frmDataExtract
             ' Binding creates a column for every data column. The loop below then hides them all,
             ' so a field shows only if a block further down turns it on.
+            ' The grid's window exists before binding: Mono drops generated columns when it is created.
+            Dim hwndExtract As IntPtr = frm.dgvExtract.Handle
             frm.dgvExtract.DataSource = dt
 
             Dim col As DataGridViewColumn

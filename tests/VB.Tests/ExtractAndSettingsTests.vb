@@ -4,6 +4,17 @@ Imports Xunit
 
 Public Class ExtractAndSettingsTests
 
+    ' Clicks the button of that text on the next message box (the other forms stay open).
+    Private Shared Sub Answer(ByVal button As String)
+        Dim timer As New Timer With {.Interval = 30, .Enabled = True}
+        AddHandler timer.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                   If box Is Nothing Then Return
+                                   timer.Dispose()
+                                   box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+                               End Sub
+    End Sub
+
     <Fact>
     Public Sub OwnerDetailsAreSavedAndShownOnReopenWithNoProductID()
         Dim frm As frmMain = OpenMain()
@@ -48,17 +59,22 @@ Public Class ExtractAndSettingsTests
         Application.DoEvents()
         frm.chkPCMailAddress.Checked = True
         Dim rows As Integer = 0
+        Dim csv As String = IO.Path.Combine(IO.Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".csv")
         OnShown(Of frmDataExtract)(Sub(result)
                                        rows = result.dgvExtract.Rows.Count
                                        result.btnMail1AllCheck.PerformClick()
-                                       Dim warning As New Timer With {.Interval = 30, .Enabled = True}
-                                       AddHandler warning.Tick, Sub()
-                                                                    Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                                                                    If box Is Nothing Then Return
-                                                                    warning.Dispose()
-                                                                    box.Close()
-                                                                End Sub
+                                       Answer("OK")
                                        result.btnSendMail.PerformClick()
+                                       Dim save As New Timer With {.Interval = 30, .Enabled = True}
+                                       AddHandler save.Tick, Sub()
+                                                                 Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                                                                 If box Is Nothing Then Return
+                                                                 save.Dispose()
+                                                                 box.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = csv
+                                                                 Answer("Yes")
+                                                                 box.Controls.OfType(Of Button)().First(Function(x) x.Text = "Save").PerformClick()
+                                                             End Sub
+                                       result.btnSaveCsvFileAll.PerformClick()
                                        result.Close()
                                    End Sub)
         frm.btnTab7Extract.PerformClick()
@@ -66,6 +82,8 @@ Public Class ExtractAndSettingsTests
         Dim handed As String = Opened()
         Assert.StartsWith("mailto:", handed)
         Assert.Contains("bcc=aoki@example.jp;inoue@example.jp;", handed)
+        Assert.Contains(csv, handed)
+        Assert.Contains("aoki@example.jp", IO.File.ReadAllText(csv, Text.Encoding.GetEncoding("Shift_JIS")))
         frm.Close()
     End Sub
 
@@ -89,7 +107,7 @@ Public Class ExtractAndSettingsTests
         grid.NotifyCurrentCellDirty(True)
         grid.EndEdit()
         Application.DoEvents()
-        OnShown(Of Form)(Sub(box) box.Controls.OfType(Of Button)().First(Function(b) b.Text = "Yes").PerformClick(), frm)
+        Answer("Yes")
         grid.CurrentCell = grid.Rows(1).Cells("NameStr")
         frm.btnMasterSave.Focus()
         frm.btnMasterSave.PerformClick()
