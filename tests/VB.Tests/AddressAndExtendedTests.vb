@@ -102,12 +102,6 @@ Public Class AddressAndExtendedTests
     End Sub
 
     ''' <summary>Answers the next message box over frm with its first button (Yes or OK).</summary>
-    Private Shared Sub AnswerYes(ByVal frm As Form)
-        OnShown(Of Form)(Sub(m)
-                             m.Controls.OfType(Of Button)().First().PerformClick()
-                         End Sub, frm)
-    End Sub
-
     ''' <summary>
     ''' In the retouch dialog: opens the file; with trim, turns it right and trims it to the upper half
     ''' by a drag on the picture; takes the result.
@@ -167,7 +161,7 @@ Public Class AddressAndExtendedTests
         frm.txtMemberKana1.Modified = True
         frm.txtMemberNo1.Text = "1"
         frm.txtMemberNo1.Modified = True
-        AnswerYes(frm)
+        Answer(DialogResult.Yes)
         frm.btnTab1Save.PerformClick()
 
         frm.utcRhythmSales.SelectedIndex = 2
@@ -185,7 +179,7 @@ Public Class AddressAndExtendedTests
             RetouchWith(png, pic Is frm.picPhoto1)
             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pic, {EventArgs.Empty})
         Next
-        AnswerYes(frm)
+        Answer(DialogResult.Yes)
         frm.btnTab2Save.PerformClick()
         Dim photo As String = Path.Combine(DataPath.GetDataPicDirPath(), "1-1.jpg")
         Assert.True(File.Exists(photo))
@@ -207,7 +201,7 @@ Public Class AddressAndExtendedTests
         Assert.Equal(New Size(40, 20), frm.picPhoto2.Image.Size)
 
         frm.btnPhoto1Del.PerformClick()
-        AnswerYes(frm)
+        Answer(DialogResult.Yes)
         frm.btnTab2Save.PerformClick()
         Assert.Null(frm.picPhoto1.Image)
         Assert.False(File.Exists(photo))

@@ -74,20 +74,6 @@ Public Class CustomerTests
         frm.Close()
     End Sub
 
-    ''' <summary>Answers the next message box (not frm) with the button that gives result; the box's text goes to said.</summary>
-    Private Shared Sub Answer(ByVal frm As Form, ByVal result As DialogResult, Optional ByVal said As List(Of String) = Nothing)
-        OnShown(Of Form)(Sub(box)
-                             If said IsNot Nothing Then said.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                             box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = result.ToString()).PerformClick()
-                         End Sub, frm)
-    End Sub
-
-    ''' <summary>Text as typed by the user (marked as modified, as typing does).</summary>
-    Private Shared Sub TypeInto(ByVal box As TextBoxBase, ByVal text As String)
-        box.Text = text
-        box.Modified = True
-    End Sub
-
     <Fact>
     Public Sub NewEntryIsNumberedAgedSavedAndChangesAreAskedFor()
         Dim frm As frmMain = OpenWith({"田中", "ﾀﾅｶ", "", "", ""})
@@ -97,14 +83,14 @@ Public Class CustomerTests
         frm.txtMemberNo1.Focus()
         Assert.Equal("2", frm.txtMemberNo1.Text)
         Dim said As New List(Of String)
-        Answer(frm, DialogResult.OK, said)
-        TypeInto(frm.txtMemberNo1, "1")
+        Answer(DialogResult.OK, said:=said)
+        TypeIn(frm.txtMemberNo1, "1")
         frm.txtMemberName1.Focus()
         Application.DoEvents()
         Assert.Equal("入力された顧客№は既に使用されています。", said.Single())
-        TypeInto(frm.txtMemberNo1, "7")
-        TypeInto(frm.txtMemberName1, "山田")
-        TypeInto(frm.txtMemberKana1, "ﾔﾏﾀﾞ")
+        TypeIn(frm.txtMemberNo1, "7")
+        TypeIn(frm.txtMemberName1, "山田")
+        TypeIn(frm.txtMemberKana1, "ﾔﾏﾀﾞ")
         frm.cboBirthday_Year.Text = "1980"
         frm.cboBirthday_Month.Text = "4"
         frm.cboBirthday_Day.Text = "5"
@@ -113,29 +99,29 @@ Public Class CustomerTests
         Application.DoEvents()
         Assert.Equal(CStr(Utility.CalcAge(#4/5/1980#)), Find(Of TextBox)(frm, "txtAge").Text)
         Assert.Equal("おひつじ", frm.cboHoroscope.Text)
-        Answer(frm, DialogResult.Yes, said)
+        Answer(DialogResult.Yes, said:=said)
         frm.btnTab1Save.PerformClick()
         Assert.Equal("田中,山田", Names(frm.dgvMemberSearch))
         Assert.Equal("7", frm.txtMemberNo1.Text)
 
-        TypeInto(frm.txtMemberName1, "山田花子")
-        Answer(frm, DialogResult.Cancel, said)
+        TypeIn(frm.txtMemberName1, "山田花子")
+        Answer(DialogResult.Cancel, said:=said)
         frm.utcRhythmSales.SelectedIndex = 2
         Application.DoEvents()
         Assert.Equal(1, frm.utcRhythmSales.SelectedIndex)
-        Answer(frm, DialogResult.No, said)
+        Answer(DialogResult.No, said:=said)
         frm.utcRhythmSales.SelectedIndex = 2
         Application.DoEvents()
         Assert.Equal(2, frm.utcRhythmSales.SelectedIndex)
         Assert.Equal("山田", frm.txtMemberName1.Text)
         frm.utcRhythmSales.SelectedIndex = 1
         Application.DoEvents()
-        TypeInto(frm.txtMemberName1, "山田花子")
-        Answer(frm, DialogResult.Cancel, said)
+        TypeIn(frm.txtMemberName1, "山田花子")
+        Answer(DialogResult.Cancel, said:=said)
         frm.Close()
         Application.DoEvents()
         Assert.True(frm.Visible)
-        Answer(frm, DialogResult.No, said)
+        Answer(DialogResult.No, said:=said)
         frm.Close()
         Assert.False(frm.Visible)
     End Sub
@@ -156,7 +142,7 @@ Public Class CustomerTests
         Dim serial As New frmInputProductSerial()
         serial.Show()
         Application.DoEvents()
-        Answer(serial, DialogResult.OK)
+        Answer(DialogResult.OK)
         serial.btnTestUse.PerformClick()
         Application.DoEvents()
         Dim frm As frmMain = Application.OpenForms.OfType(Of frmMain)().Last()
@@ -165,9 +151,9 @@ Public Class CustomerTests
         Assert.True(frm.btnTab1NewEntry.Enabled)
         frm.btnTab1NewEntry.PerformClick()
         frm.txtMemberNo1.Focus()
-        TypeInto(frm.txtMemberName1, "三十番")
-        TypeInto(frm.txtMemberKana1, "ｻﾝｼﾞｭｳ")
-        Answer(frm, DialogResult.Yes)
+        TypeIn(frm.txtMemberName1, "三十番")
+        TypeIn(frm.txtMemberKana1, "ｻﾝｼﾞｭｳ")
+        Answer(DialogResult.Yes)
         frm.btnTab1Save.PerformClick()
         Assert.Equal("30", frm.txtMemberNo1.Text)
         Assert.False(frm.btnTab1NewEntry.Enabled)

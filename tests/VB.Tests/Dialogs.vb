@@ -35,4 +35,49 @@ Friend Module Dialogs
         Find(Of Button)(f, button).PerformClick()
         Return shown
     End Function
+
+    ''' <summary>
+    ''' Answers the password setting dialog (frmPasswordSetting) with a password and secret answer.
+    ''' </summary>
+    Sub SetPasswordWhenAsked(ByVal password As String, ByVal answer As String)
+        OnShown(Of ObdeVia.Rhythm.Shared.frmPasswordSetting)(Sub(f)
+                                                                Find(Of RadioButton)(f, "rdoUsePassword").Checked = True
+                                                                Find(Of TextBox)(f, "txtPasswd").Text = password
+                                                                Find(Of TextBox)(f, "txtPasswdConfirm").Text = password
+                                                                Find(Of TextBox)(f, "txtAnswer").Text = answer
+                                                                Find(Of Button)(f, "btnOK").PerformClick()
+                                                            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The MD5 of the text in the XX-XX-... form the program stores.
+    ''' </summary>
+    Function Md5(ByVal s As String) As String
+        Return BitConverter.ToString(New Security.Cryptography.MD5CryptoServiceProvider().ComputeHash(Text.Encoding.ASCII.GetBytes(s)))
+    End Function
+
+    ''' <summary>
+    ''' Answers the next message box with the button that gives result (its text goes to said), then
+    ''' runs after.
+    ''' </summary>
+    Sub Answer(ByVal result As DialogResult, Optional ByVal after As Action = Nothing, Optional ByVal said As List(Of String) = Nothing)
+        Dim timer As New Timer With {.Interval = 30}
+        AddHandler timer.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
+                                   If box Is Nothing Then Return
+                                   timer.Dispose()
+                                   If said IsNot Nothing Then said.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)))
+                                   box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = result.ToString()).PerformClick()
+                                   If after IsNot Nothing Then after()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Puts text into a box as typing does (typed text marks the box modified).
+    ''' </summary>
+    Sub TypeIn(ByVal box As TextBoxBase, ByVal text As String)
+        box.Text = text
+        box.Modified = True
+    End Sub
 End Module

@@ -4,17 +4,6 @@ Imports Xunit
 
 Public Class ExtractAndSettingsTests
 
-    ' Clicks the button of that text on the next message box (the other forms stay open).
-    Private Shared Sub Answer(ByVal button As String)
-        Dim timer As New Timer With {.Interval = 30, .Enabled = True}
-        AddHandler timer.Tick, Sub()
-                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                                   If box Is Nothing Then Return
-                                   timer.Dispose()
-                                   box.Controls.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
-                               End Sub
-    End Sub
-
     <Fact>
     Public Sub OwnerDetailsAreSavedAndShownOnReopenWithNoProductID()
         Dim frm As frmMain = OpenMain()
@@ -63,7 +52,7 @@ Public Class ExtractAndSettingsTests
         OnShown(Of frmDataExtract)(Sub(result)
                                        rows = result.dgvExtract.Rows.Count
                                        result.btnMail1AllCheck.PerformClick()
-                                       Answer("OK")
+                                       Answer(DialogResult.OK)
                                        result.btnSendMail.PerformClick()
                                        Dim save As New Timer With {.Interval = 30, .Enabled = True}
                                        AddHandler save.Tick, Sub()
@@ -71,7 +60,7 @@ Public Class ExtractAndSettingsTests
                                                                  If box Is Nothing Then Return
                                                                  save.Dispose()
                                                                  box.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = csv
-                                                                 Answer("Yes")
+                                                                 Answer(DialogResult.Yes)
                                                                  box.Controls.OfType(Of Button)().First(Function(x) x.Text = "Save").PerformClick()
                                                              End Sub
                                        result.btnSaveCsvFileAll.PerformClick()
@@ -107,7 +96,7 @@ Public Class ExtractAndSettingsTests
         grid.NotifyCurrentCellDirty(True)
         grid.EndEdit()
         Application.DoEvents()
-        Answer("Yes")
+        Answer(DialogResult.Yes)
         grid.CurrentCell = grid.Rows(1).Cells("NameStr")
         frm.btnMasterSave.Focus()
         frm.btnMasterSave.PerformClick()

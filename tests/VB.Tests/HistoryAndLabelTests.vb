@@ -4,17 +4,6 @@ Imports Xunit
 
 Public Class HistoryAndLabelTests
 
-    ''' <summary>Answers Yes to the next message box.</summary>
-    Private Shared Sub AnswerYes(ByVal frm As frmMain)
-        OnShown(Of Form)(Sub(box) box.DialogResult = DialogResult.Yes, frm)
-    End Sub
-
-    ''' <summary>Puts text into a box as typing does (typed text marks the box modified).</summary>
-    Private Shared Sub TypeIn(ByVal box As TextBox, ByVal text As String)
-        box.Text = text
-        box.Modified = True
-    End Sub
-
     ''' <summary>Registers a new customer on the basic-data tab, as a user would.</summary>
     Private Shared Sub SaveCustomer(ByVal frm As frmMain, ByVal name As String, ByVal kana As String, Optional ByVal no As String = "1", Optional ByVal fill As Action = Nothing)
         frm.utcRhythmSales.SelectedIndex = 1
@@ -24,7 +13,7 @@ Public Class HistoryAndLabelTests
         TypeIn(frm.txtMemberKana1, kana)
         TypeIn(frm.txtMemberNo1, no)
         If fill IsNot Nothing Then fill()
-        AnswerYes(frm)
+        Answer(DialogResult.Yes)
         frm.btnTab1Save.PerformClick()
     End Sub
 
@@ -73,7 +62,7 @@ Public Class HistoryAndLabelTests
         Assert.Equal({"初回来店", "電話予約"}, NoteTitles(frm))
 
         ' Save; the memos are in the database.
-        AnswerYes(frm)
+        Answer(DialogResult.Yes)
         frm.btnTab4Save.PerformClick()
         Dim notes As New RhythmDBDataSet.CustomerNoteDataTable
         Dim adp As New RhythmDBDataSetTableAdapters.CustomerNoteTableAdapter
@@ -115,7 +104,7 @@ Public Class HistoryAndLabelTests
 
         ' Delete the first memo and save.
         frm.dgvMemberNote.Rows(0).Cells("Delete").Value = True
-        AnswerYes(frm)
+        Answer(DialogResult.Yes)
         frm.btnTab4Save.PerformClick()
         adp.FillByCustomerID(notes, id)
         Assert.Equal({"電話予約"}, notes.Select().Select(Function(r) CStr(r("NoteTitle"))).ToArray())
@@ -130,7 +119,7 @@ Public Class HistoryAndLabelTests
                          frm.utcRhythmSales.SelectedIndex = 2
                          Application.DoEvents()
                          frm.cboAddressLabel.SelectedIndex = index
-                         AnswerYes(frm)
+                         Answer(DialogResult.Yes)
                          frm.btnTab2Save.PerformClick()
                      End Sub
         SaveCustomer(frm, "山田太郎", "ﾔﾏﾀﾞﾀﾛｳ", "1", Sub()

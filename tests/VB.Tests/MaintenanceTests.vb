@@ -22,19 +22,6 @@ Public Class MaintenanceTests
         End Try
     End Function
 
-    ''' <summary>Answers the next message box with the button giving result.</summary>
-    Private Shared Sub Answer(ByVal result As DialogResult, Optional ByVal after As Action = Nothing)
-        Dim timer As New Timer With {.Interval = 30}
-        AddHandler timer.Tick, Sub()
-                                   Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
-                                   If f Is Nothing Then Return
-                                   timer.Dispose()
-                                   f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = result.ToString()).PerformClick()
-                                   If after IsNot Nothing Then after()
-                               End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>Picks file in the next file dialog and clicks its Open/Save button.</summary>
     Private Shared Sub ChooseFile(ByVal file As String, Optional ByVal after As Action = Nothing)
         Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance

@@ -1,25 +1,13 @@
-Imports System.Security.Cryptography
-Imports System.Text
 Imports ObdeVia.Rhythm.Shared
 Imports Xunit
 
 Public Class PasswordTests
 
-    Private Shared Function Md5(ByVal s As String) As String
-        Return BitConverter.ToString(New MD5CryptoServiceProvider().ComputeHash(Encoding.ASCII.GetBytes(s)))
-    End Function
-
     <Fact>
     Public Sub PasswordSetThenRightWrongCancelAndDeletedAfterSecretAnswer()
         Dim auth As New Authentication(Nothing, Nothing, Nothing)
 
-        OnShown(Of frmPasswordSetting)(Sub(f)
-                                          Find(Of RadioButton)(f, "rdoUsePassword").Checked = True
-                                          Find(Of TextBox)(f, "txtPasswd").Text = "secret123"
-                                          Find(Of TextBox)(f, "txtPasswdConfirm").Text = "secret123"
-                                          Find(Of TextBox)(f, "txtAnswer").Text = "tama"
-                                          Find(Of Button)(f, "btnOK").PerformClick()
-                                      End Sub)
+        SetPasswordWhenAsked("secret123", "tama")
         Assert.True(auth.PasswordSetting_DB(New Form()))
         Assert.Equal(Md5("secret123"), auth.PasswdHash)
         Assert.Equal(Md5("tama"), auth.AnswerHash)

@@ -97,17 +97,11 @@ Public Class StartTests
         Dim frm As frmMain = OpenMain()
         frm.utcRhythmSales.SelectedIndex = 0
         Application.DoEvents()
-        OnShown(Of frmPasswordSetting)(Sub(f)
-                                          Find(Of RadioButton)(f, "rdoUsePassword").Checked = True
-                                          Find(Of TextBox)(f, "txtPasswd").Text = "secret123"
-                                          Find(Of TextBox)(f, "txtPasswdConfirm").Text = "secret123"
-                                          Find(Of TextBox)(f, "txtAnswer").Text = "tama"
-                                          Find(Of Button)(f, "btnOK").PerformClick()
-                                      End Sub)
+        SetPasswordWhenAsked("secret123", "tama")
         frm.btnPasswdSetting.PerformClick()
         frm.Close()
         Dim hash As Object = Stored("Password")
-        Assert.Equal(BitConverter.ToString(New Security.Cryptography.MD5CryptoServiceProvider().ComputeHash(Text.Encoding.ASCII.GetBytes("secret123"))), hash)
+        Assert.Equal(Md5("secret123"), hash)
 
         Dim refused As Boolean
         OnShown(Of frmPasswordAuth)(Sub(f)
