@@ -32,20 +32,7 @@ Public Class ExtractAndSettingsTests
 
     <Fact>
     Public Sub ExtractionListsTheCustomersAndMailsThemAll()
-        NewDatabase()
-        Dim customers As New RhythmDBDataSet.CustomerDataTable
-        For Each mail As String In {"aoki@example.jp", "inoue@example.jp"}
-            Dim row As RhythmDBDataSet.CustomerRow = CType(customers.NewRow, RhythmDBDataSet.CustomerRow)
-            row.CustomerName = mail
-            row.CustomerKana = "ｱ"
-            row.MailAddress1 = mail
-            customers.Rows.Add(row)
-        Next
-        Call New RhythmDBDataSetTableAdapters.CustomerTableAdapter().Update(customers)
-        Dim frm As New frmMain()
-        frm.Show()
-        frm.utcRhythmSales.SelectedIndex = 4
-        Application.DoEvents()
+        Dim frm As frmMain = ExtractionTabOver({"CustomerName=aoki", "MailAddress1=aoki@example.jp"}, {"CustomerName=inoue", "MailAddress1=inoue@example.jp"})
         frm.chkPCMailAddress.Checked = True
         Dim rows As Integer = 0
         Dim csv As String = IO.Path.Combine(IO.Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".csv")
@@ -73,6 +60,82 @@ Public Class ExtractAndSettingsTests
         Assert.Contains("bcc=aoki@example.jp;inoue@example.jp;", handed)
         Assert.Contains(csv, handed)
         Assert.Contains("aoki@example.jp", IO.File.ReadAllText(csv, Text.Encoding.GetEncoding("Shift_JIS")))
+        frm.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Adds customers, each given as Column=value items, and opens the extraction tab.
+    ''' </summary>
+    Private Function ExtractionTabOver(ByVal ParamArray customers As String()()) As frmMain
+        NewDatabase()
+        Dim table As New RhythmDBDataSet.CustomerDataTable
+        For Each c As String() In customers
+            Dim row As RhythmDBDataSet.CustomerRow = CType(table.NewRow, RhythmDBDataSet.CustomerRow)
+            row.CustomerKana = "ｱ"
+            For Each item As String In c
+                row(item.Split("="c)(0)) = item.Split("="c)(1)
+            Next
+            table.Rows.Add(row)
+        Next
+        Call New RhythmDBDataSetTableAdapters.CustomerTableAdapter().Update(table)
+        Dim frm As New frmMain()
+        frm.Show()
+        frm.utcRhythmSales.SelectedIndex = 4
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Extracts and returns the names in the result grid; act runs on the result window first.
+    ''' </summary>
+    Private Function Extract(ByVal frm As frmMain, Optional ByVal act As Action(Of frmDataExtract) = Nothing) As List(Of String)
+        Dim names As New List(Of String)
+        OnShown(Of frmDataExtract)(Sub(result)
+                                       For Each r As DataGridViewRow In result.dgvExtract.Rows
+                                           names.Add(CStr(r.Cells("CustomerName").Value))
+                                       Next
+                                       If act IsNot Nothing Then act(result)
+                                       result.Close()
+                                   End Sub)
+        frm.btnTab7Extract.PerformClick()
+        Return names
+    End Function
+
+    <Fact>
+    Public Sub AConditionPickedInItsDialogNarrowsTheExtractionAndTheResultCopiesAsCsv()
+        Dim frm As frmMain = ExtractionTabOver({"CustomerName=青木", "Sex=1"}, {"CustomerName=井上", "Sex=2"})
+        OnShown(Of frmDataExtractCondition)(Sub(pick)
+                                                Find(Of Button)(pick, "btnAllCheck").PerformClick()
+                                                Find(Of DataGridView)(pick, "dgvCond").Rows(0).Cells("Check").Value = False
+                                                Find(Of Button)(pick, "btnEntryItem").PerformClick()
+                                            End Sub)
+        frm.chkCondSex.Checked = True
+        Assert.Equal("女性,法人", frm.lblCondSex.Text)
+        Dim copied As String = ""
+        Dim names As List(Of String) = Extract(frm, Sub(result)
+                                                        result.dgvExtract.SelectAll()
+                                                        result.smiCsvCopy.PerformClick()
+                                                        copied = Clipboard.GetText()
+                                                    End Sub)
+        Assert.Equal({"井上"}, names)
+        Assert.Contains(",井上,", copied)
+        Assert.DoesNotContain("青木", copied)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnAgeRangeSelectsByBirthdayAndAReversedRangeIsRefused()
+        Dim frm As frmMain = ExtractionTabOver({"CustomerName=青木", "Birthday=" & (Now.Year - 45) & "0101"}, {"CustomerName=井上", "Birthday=" & (Now.Year - 20) & "0101"})
+        frm.chkCondAge.Checked = True
+        frm.cboCondAgeFrom.SelectedItem = "40"
+        frm.cboCondAgeTo.SelectedItem = "50"
+        Assert.Equal({"青木"}, Extract(frm))
+
+        frm.cboCondAgeFrom.SelectedItem = "60"
+        Dim said As New List(Of String)
+        Answer(DialogResult.OK, Nothing, said)
+        frm.btnTab7Extract.PerformClick()
+        Assert.Contains("の条件が正しくありません。", said.Single())
         frm.Close()
     End Sub
 
