@@ -516,6 +516,7 @@ Partial Public Class frmMain
                     tsmCopy.Enabled = False
                 End If
             Else
+                tsmPaste.Enabled = True
                 If tb.SelectionLength > 0 Then 'それ以外でcut/copy対象項目が選択されている場合
                     tsmCut.Enabled = True    'cut,copy機能許可
                     tsmCopy.Enabled = True
