@@ -139,6 +139,25 @@ Public Class ExtractAndSettingsTests
         frm.Close()
     End Sub
 
+    ''' <summary>
+    ''' Types a new name over the first row of the name list shown and saves it (answering Yes).
+    ''' </summary>
+    Private Shared Sub RenameFirstAndSave(ByVal frm As frmMain, ByVal name As String)
+        Dim grid As DataGridView = frm.dgvNameList
+        grid.Focus()
+        grid.CurrentCell = grid.Rows(0).Cells("NameStr")
+        grid.BeginEdit(False)
+        grid.EditingControl.Text = name
+        grid.NotifyCurrentCellDirty(True)
+        grid.EndEdit()
+        Application.DoEvents()
+        Answer(DialogResult.Yes)
+        grid.CurrentCell = grid.Rows(1).Cells("NameStr")
+        frm.btnMasterSave.Focus()
+        frm.btnMasterSave.PerformClick()
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub ANameEditedInTheOccupationListIsSavedAndOfferedOnTheBasicDataTab()
         NewDatabase()
@@ -151,24 +170,39 @@ Public Class ExtractAndSettingsTests
         frm.utcRhythmSales.SelectedIndex = 5
         Application.DoEvents()
         frm.btnSelectOccupation.PerformClick()
-        Dim grid As DataGridView = frm.dgvNameList
-        grid.Focus()
-        grid.CurrentCell = grid.Rows(0).Cells("NameStr")
-        grid.BeginEdit(False)
-        grid.EditingControl.Text = "会社員"
-        grid.NotifyCurrentCellDirty(True)
-        grid.EndEdit()
-        Application.DoEvents()
-        Answer(DialogResult.Yes)
-        grid.CurrentCell = grid.Rows(1).Cells("NameStr")
-        frm.btnMasterSave.Focus()
-        frm.btnMasterSave.PerformClick()
-        Application.DoEvents()
+        RenameFirstAndSave(frm, "会社員")
 
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 1)
         Assert.Equal(2, names.Rows.Count)
         Assert.Equal("会社員", names.Rows(0)("NameStr"))
         Assert.Contains("会社員", frm.cboOccupation.Items.Cast(Of Object)().Select(Function(x) frm.cboOccupation.GetItemText(x)))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AQuestionnaireItemAndAnAnswerForItAreRenamedSavedAndOffered()
+        NewDatabase()
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
+        names.Rows.Add(20, 1, "趣味")
+        names.Rows.Add(20, 2, "職歴")
+        names.Rows.Add(21, 1, "釣り")
+        names.Rows.Add(21, 2, "登山")
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().Update(names)
+        Dim frm As New frmMain()
+        frm.Show()
+        frm.utcRhythmSales.SelectedIndex = 5
+        Application.DoEvents()
+        frm.btnSelectEnqueteItem.PerformClick()
+        RenameFirstAndSave(frm, "休日")
+        frm.btnSelectEnqueteDetail.PerformClick()
+        frm.cboItemSelect.SelectedIndex = 0
+        Assert.Equal("休日", frm.cboItemSelect.Text)
+        RenameFirstAndSave(frm, "読書")
+
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 21)
+        Assert.Equal("読書", names.Rows(0)("NameStr"))
+        Assert.Equal("休日", frm.lblTitle_Unquete1.Text)
+        Assert.Contains("読書", frm.cboUnquete1.Items.Cast(Of Object)().Select(Function(x) frm.cboUnquete1.GetItemText(x)))
         frm.Close()
     End Sub
 
