@@ -64,6 +64,17 @@ Public Class ExtractAndSettingsTests
     End Sub
 
     ''' <summary>
+    ''' The main window, shown with the given tab selected.
+    ''' </summary>
+    Private Shared Function MainOnTab(ByVal index As Integer) As frmMain
+        Dim frm As New frmMain()
+        frm.Show()
+        frm.utcRhythmSales.SelectedIndex = index
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>
     ''' Adds customers, each given as Column=value items, and opens the extraction tab.
     ''' </summary>
     Private Function ExtractionTabOver(ByVal ParamArray customers As String()()) As frmMain
@@ -78,11 +89,7 @@ Public Class ExtractAndSettingsTests
             table.Rows.Add(row)
         Next
         Call New RhythmDBDataSetTableAdapters.CustomerTableAdapter().Update(table)
-        Dim frm As New frmMain()
-        frm.Show()
-        frm.utcRhythmSales.SelectedIndex = 4
-        Application.DoEvents()
-        Return frm
+        Return MainOnTab(4)
     End Function
 
     ''' <summary>
@@ -140,6 +147,19 @@ Public Class ExtractAndSettingsTests
     End Sub
 
     ''' <summary>
+    ''' Stores the NameSetting rows (NameDiv, NameID, NameStr) and opens the name-list tab.
+    ''' </summary>
+    Private Shared Function NameListTabOver(ByVal ParamArray rows As Object()()) As frmMain
+        NewDatabase()
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
+        For Each row As Object() In rows
+            names.Rows.Add(row)
+        Next
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().Update(names)
+        Return MainOnTab(5)
+    End Function
+
+    ''' <summary>
     ''' Types a new name over the first row of the name list shown and saves it (answering Yes).
     ''' </summary>
     Private Shared Sub RenameFirstAndSave(ByVal frm As frmMain, ByVal name As String)
@@ -160,18 +180,11 @@ Public Class ExtractAndSettingsTests
 
     <Fact>
     Public Sub ANameEditedInTheOccupationListIsSavedAndOfferedOnTheBasicDataTab()
-        NewDatabase()
-        Dim names As New RhythmDBDataSet.NameSettingDataTable
-        names.Rows.Add(1, 1, "自営業")
-        names.Rows.Add(1, 2, "学生")
-        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().Update(names)
-        Dim frm As New frmMain()
-        frm.Show()
-        frm.utcRhythmSales.SelectedIndex = 5
-        Application.DoEvents()
+        Dim frm As frmMain = NameListTabOver({1, 1, "自営業"}, {1, 2, "学生"})
         frm.btnSelectOccupation.PerformClick()
         RenameFirstAndSave(frm, "会社員")
 
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 1)
         Assert.Equal(2, names.Rows.Count)
         Assert.Equal("会社員", names.Rows(0)("NameStr"))
@@ -181,17 +194,7 @@ Public Class ExtractAndSettingsTests
 
     <Fact>
     Public Sub AQuestionnaireItemAndAnAnswerForItAreRenamedSavedAndOffered()
-        NewDatabase()
-        Dim names As New RhythmDBDataSet.NameSettingDataTable
-        names.Rows.Add(20, 1, "趣味")
-        names.Rows.Add(20, 2, "職歴")
-        names.Rows.Add(21, 1, "釣り")
-        names.Rows.Add(21, 2, "登山")
-        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().Update(names)
-        Dim frm As New frmMain()
-        frm.Show()
-        frm.utcRhythmSales.SelectedIndex = 5
-        Application.DoEvents()
+        Dim frm As frmMain = NameListTabOver({20, 1, "趣味"}, {20, 2, "職歴"}, {21, 1, "釣り"}, {21, 2, "登山"})
         frm.btnSelectEnqueteItem.PerformClick()
         RenameFirstAndSave(frm, "休日")
         frm.btnSelectEnqueteDetail.PerformClick()
@@ -199,6 +202,7 @@ Public Class ExtractAndSettingsTests
         Assert.Equal("休日", frm.cboItemSelect.Text)
         RenameFirstAndSave(frm, "読書")
 
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 21)
         Assert.Equal("読書", names.Rows(0)("NameStr"))
         Assert.Equal("休日", frm.lblTitle_Unquete1.Text)
