@@ -31,19 +31,13 @@ Partial Public Class frmMain
         ' This must be reset after initialization, or later user edits would never set
         ' m_blnModify.
         m_blnNoModifyEvent = False
-        UseCopyPasteMenu(Me)
 
-    End Sub
-
-    ''' <summary>
-    ''' Mono gives every TextBox a built-in menu, shown ahead of its ContextMenuStrip; the boxes that
-    ''' use cnsCopyPaste drop it so that menu is the one shown.
-    ''' </summary>
-    Private Sub UseCopyPasteMenu(ByVal ctlParent As Control)
-        For Each ctl As Control In ctlParent.Controls
+        ' Mono gives every TextBox a built-in menu, shown ahead of its ContextMenuStrip; the boxes
+        ' that use cnsCopyPaste drop it so that menu is the one shown.
+        For Each ctl As Control In GetAllControls(Me)
             If ctl.ContextMenuStrip Is cnsCopyPaste Then ctl.ContextMenu = Nothing
-            UseCopyPasteMenu(ctl)
         Next
+
     End Sub
 
 #End Region
