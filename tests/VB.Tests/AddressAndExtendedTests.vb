@@ -149,11 +149,7 @@ Public Class AddressAndExtendedTests
             bmp.Save(png, Imaging.ImageFormat.Png)
         End Using
 
-        Dim frm As New frmMain()
-        frm.Show()
-        Application.DoEvents()
-        frm.utcRhythmSales.SelectedIndex = 1
-        Application.DoEvents()
+        Dim frm As frmMain = ShowMain(1)
         frm.btnTab1NewEntry.PerformClick()
         frm.txtMemberName1.Text = "山田 花子"
         frm.txtMemberName1.Modified = True

@@ -21,10 +21,7 @@ Public Class CustomerTests
             dt.Rows.Add(dr)
         Next
         Call New CustomerTableAdapter().Update(dt)
-        Dim frm As New frmMain()
-        frm.Show()
-        Application.DoEvents()
-        Return frm
+        Return ShowMain()
     End Function
 
     ''' <summary>Clicks the search dock's tab with the given caption on the strip at the window's left edge.</summary>

@@ -6,9 +6,7 @@ Public Class ExtractAndSettingsTests
 
     <Fact>
     Public Sub OwnerDetailsAreSavedAndShownOnReopenWithNoProductID()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 0
-        Application.DoEvents()
+        Dim frm As frmMain = OpenMain(0)
         frm.txtOwnerName.Focus()
         frm.txtOwnerName.Text = "山田花子"
         frm.txtOwnerName.Modified = True
@@ -19,9 +17,7 @@ Public Class ExtractAndSettingsTests
         Application.DoEvents()
         frm.Close()
 
-        Dim again As New frmMain()
-        again.Show()
-        Application.DoEvents()
+        Dim again As frmMain = ShowMain()
         Assert.Equal("山田花子", again.txtOwnerName.Text)
         Assert.Equal("03-1234-5678", again.txtOwnerTel.Text)
         Assert.Equal("", again.txtProductID.Text)
@@ -34,27 +30,23 @@ Public Class ExtractAndSettingsTests
     Public Sub ExtractionListsTheCustomersAndMailsThemAll()
         Dim frm As frmMain = ExtractionTabOver({"CustomerName=aoki", "MailAddress1=aoki@example.jp"}, {"CustomerName=inoue", "MailAddress1=inoue@example.jp"})
         frm.chkPCMailAddress.Checked = True
-        Dim rows As Integer = 0
         Dim csv As String = IO.Path.Combine(IO.Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".csv")
-        OnShown(Of frmDataExtract)(Sub(result)
-                                       rows = result.dgvExtract.Rows.Count
-                                       result.btnMail1AllCheck.PerformClick()
-                                       Answer(DialogResult.OK)
-                                       result.btnSendMail.PerformClick()
-                                       Dim save As New Timer With {.Interval = 30, .Enabled = True}
-                                       AddHandler save.Tick, Sub()
-                                                                 Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
-                                                                 If box Is Nothing Then Return
-                                                                 save.Dispose()
-                                                                 box.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = csv
-                                                                 Answer(DialogResult.Yes)
-                                                                 box.Controls.OfType(Of Button)().First(Function(x) x.Text = "Save").PerformClick()
-                                                             End Sub
-                                       result.btnSaveCsvFileAll.PerformClick()
-                                       result.Close()
-                                   End Sub)
-        frm.btnTab7Extract.PerformClick()
-        Assert.Equal(2, rows)
+        Dim names As List(Of String) = Extract(frm, Sub(result)
+                                                        result.btnMail1AllCheck.PerformClick()
+                                                        Answer(DialogResult.OK)
+                                                        result.btnSendMail.PerformClick()
+                                                        Dim save As New Timer With {.Interval = 30, .Enabled = True}
+                                                        AddHandler save.Tick, Sub()
+                                                                                  Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                                                                                  If box Is Nothing Then Return
+                                                                                  save.Dispose()
+                                                                                  box.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = csv
+                                                                                  Answer(DialogResult.Yes)
+                                                                                  box.Controls.OfType(Of Button)().First(Function(x) x.Text = "Save").PerformClick()
+                                                                              End Sub
+                                                        result.btnSaveCsvFileAll.PerformClick()
+                                                    End Sub)
+        Assert.Equal(2, names.Count)
         Dim handed As String = Opened()
         Assert.StartsWith("mailto:", handed)
         Assert.Contains("bcc=aoki@example.jp;inoue@example.jp;", handed)
@@ -62,17 +54,6 @@ Public Class ExtractAndSettingsTests
         Assert.Contains("aoki@example.jp", IO.File.ReadAllText(csv, Text.Encoding.GetEncoding("Shift_JIS")))
         frm.Close()
     End Sub
-
-    ''' <summary>
-    ''' The main window, shown with the given tab selected.
-    ''' </summary>
-    Private Shared Function MainOnTab(ByVal index As Integer) As frmMain
-        Dim frm As New frmMain()
-        frm.Show()
-        frm.utcRhythmSales.SelectedIndex = index
-        Application.DoEvents()
-        Return frm
-    End Function
 
     ''' <summary>
     ''' Adds customers, each given as Column=value items, and opens the extraction tab.
@@ -89,7 +70,7 @@ Public Class ExtractAndSettingsTests
             table.Rows.Add(row)
         Next
         Call New RhythmDBDataSetTableAdapters.CustomerTableAdapter().Update(table)
-        Return MainOnTab(4)
+        Return ShowMain(4)
     End Function
 
     ''' <summary>
@@ -156,7 +137,7 @@ Public Class ExtractAndSettingsTests
             names.Rows.Add(row)
         Next
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().Update(names)
-        Return MainOnTab(5)
+        Return ShowMain(5)
     End Function
 
     ''' <summary>
@@ -212,9 +193,7 @@ Public Class ExtractAndSettingsTests
 
     <Fact>
     Public Sub TheHelpFileGoesToTheDesktopOpener()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 6
-        Application.DoEvents()
+        Dim frm As frmMain = OpenMain(6)
         frm.cmdHelp.PerformClick()
         Assert.EndsWith("/RhythmDBHelp.chm", Opened().Trim())
         frm.Close()

@@ -11,8 +11,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub TheForumLinkGoesToTheDesktopOpener()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 6
+        Dim frm As frmMain = OpenMain(6)
         frm.btnForum.PerformClick()
         Assert.StartsWith("http", Opened())
         frm.Close()
@@ -32,9 +31,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub TheTextMenuCopiesFromReadOnlyBoxesAndCutsAndPastesInOthers()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 0
-        Application.DoEvents()
+        Dim frm As frmMain = OpenMain(0)
         frm.txtProductID.Text = "X"
         frm.txtProductID.SelectAll()
         Dim menu As ContextMenuStrip = RightClick(frm.txtProductID)

@@ -42,12 +42,7 @@ Public Class MaintenanceTests
     Private Shared Function OpenFreeEdition() As frmMain
         NewDatabase()
         Sql("INSERT INTO Control (keyword) VALUES ('ProductID_DB')")
-        Dim frm As New frmMain()
-        frm.Show()
-        Application.DoEvents()
-        frm.utcRhythmSales.SelectedIndex = 6
-        Application.DoEvents()
-        Return frm
+        Return ShowMain(6)
     End Function
 
     <Fact>
@@ -109,9 +104,7 @@ Public Class MaintenanceTests
 
     <Fact>
     Public Sub BackupToAZipAndRestoreBringsBackTheDataAsItWas()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 6
-        Application.DoEvents()
+        Dim frm As frmMain = OpenMain(6)
         Sql("INSERT INTO Customer (CustomerNo, CustomerName, CustomerKana) VALUES (1, '青木', 'ｱｵｷ')")
         Dim zip As String = Path.Combine(Path.GetDirectoryName(Path.GetDirectoryName(DataPath.GetDataDirPath().TrimEnd("/"c))), "backup.zip")
 
@@ -130,9 +123,7 @@ Public Class MaintenanceTests
 
     <Fact>
     Public Sub PostalCodeUpdateReplacesTheTableAndCancelKeepsTheOldRows()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 6
-        Application.DoEvents()
+        Dim frm As frmMain = OpenMain(6)
         Dim csv As String = Path.Combine(Path.GetDirectoryName(Path.GetDirectoryName(DataPath.GetDataDirPath().TrimEnd("/"c))), "KEN_ALL.CSV")
         Using w As New StreamWriter(csv, False, Text.Encoding.GetEncoding("Shift_JIS"))
             For i As Integer = 0 To 99999

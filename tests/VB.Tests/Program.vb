@@ -50,13 +50,24 @@ Friend Module Program
     End Function
 
     ''' <summary>
-    ''' The main window on a new database, shown and loaded.
+    ''' The main window on a new database, shown and loaded, on the given tab if one is given.
     ''' </summary>
-    Function OpenMain() As frmMain
+    Function OpenMain(Optional ByVal tab As Integer = -1) As frmMain
         NewDatabase()
+        Return ShowMain(tab)
+    End Function
+
+    ''' <summary>
+    ''' The main window on the current database, shown and loaded, on the given tab if one is given.
+    ''' </summary>
+    Function ShowMain(Optional ByVal tab As Integer = -1) As frmMain
         Dim frm As New frmMain()
         frm.Show()
         Application.DoEvents()
+        If tab >= 0 Then
+            frm.utcRhythmSales.SelectedIndex = tab
+            Application.DoEvents()
+        End If
         Return frm
     End Function
 End Module

@@ -94,9 +94,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub PasswordSetOnOwnerTabIsAskedAtNextStartAndDeletedAfterSecretAnswer()
-        Dim frm As frmMain = OpenMain()
-        frm.utcRhythmSales.SelectedIndex = 0
-        Application.DoEvents()
+        Dim frm As frmMain = OpenMain(0)
         SetPasswordWhenAsked("secret123", "tama")
         frm.btnPasswdSetting.PerformClick()
         frm.Close()
