@@ -175,4 +175,38 @@ Module Utility
          End If
     End Function
 
+    ''' <summary>
+    ''' Adds a name to a name list when the grid's new row is entered, where the grid itself does
+    ''' not (Mono's grid raises neither DefaultValuesNeeded nor RowValidating, and runs AddNew twice
+    ''' for its new row, committing the first blank): a row goes into the bound table with the
+    ''' NameDiv and next NameID that the form's DefaultValuesNeeded handler gives it, the entered cell
+    ''' moves onto it, and the form's RowValidating handler applies the list's size rule. Where the
+    ''' grid adds the row itself, its new row is bound already and nothing is done here.
+    ''' </summary>
+    Public Sub AddNameRow(ByVal dgv As DataGridView, ByVal e As DataGridViewCellEventArgs, _
+                          ByVal defaultValuesNeeded As DataGridViewRowEventHandler, _
+                          ByVal rowValidating As DataGridViewCellCancelEventHandler)
+        If e.RowIndex <> dgv.NewRowIndex OrElse dgv.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Exit Sub
+
+        ' The grid's own new row is taken away while the row is added, so that the grid adds none.
+        dgv.AllowUserToAddRows = False
+        ' NameDiv and NameID are filled in by the handler, which compares every row's NameID.
+        DirectCast(dgv.DataSource, DataTable).Rows.Add(0, 0, "")
+        defaultValuesNeeded(dgv, New DataGridViewRowEventArgs(dgv.Rows(e.RowIndex)))
+        dgv.AllowUserToAddRows = True
+        dgv.CurrentCell = dgv.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        ' Once the list is full, the size rule takes the new row away again.
+        rowValidating(dgv, New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex))
+    End Sub
+
+    ''' <summary>
+    ''' Drops the names added to a list and left blank, as the grids' RowValidated handlers do
+    ''' where the grid raises that event (Mono's does not), so that no blank name is saved.
+    ''' </summary>
+    Public Sub DropBlankNames(ByVal dt As DataTable)
+        For Each row As DataRow In dt.Select("Isnull(NameStr, '') = ''", "", DataViewRowState.Added)
+            row.Delete()
+        Next
+    End Sub
+
 End Module

@@ -63,6 +63,7 @@ Partial Public Class frmMain
 
     Private Sub dgvNameList_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvNameList.CellEnter
         Dim dgvwCurrent As DataGridView = DirectCast(sender, DataGridView)
+        AddNameRow(dgvwCurrent, e, AddressOf dgvNameList_DefaultValuesNeeded, AddressOf dgvNameList_RowValidating)
     End Sub
 
     Private Sub dgvNameList_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvNameList.CellValueChanged
@@ -239,6 +240,9 @@ Partial Public Class frmMain
 
             ' EndEdit commits the cell being edited so its value is part of the update.
             dgvNameList.EndEdit()
+            ' Leaving the current cell keeps Mono's grid from moving it onto the new row (and so adding
+            ' a row) while rows are deleted below.
+            dgvNameList.CurrentCell = Nothing
 
             If Not dgvNameList.Tag = DispStatus.DispEnquete Then
 
@@ -251,13 +255,14 @@ Partial Public Class frmMain
 
                 For Each dgvrSelected As DataGridViewRow In Me.dgvNameList.SelectedRows
                     If dgvrSelected.IsNewRow = False Then
-                        Me.dgvNameList.Rows.Remove(dgvrSelected)
+                        DirectCast(dgvrSelected.DataBoundItem, DataRowView).Delete()
                     End If
                 Next
             End If
 
             If Not Me.dgvNameList.DataSource Is Nothing Then
                 Dim dtTmpNameSetting As RhythmDBDataSet.NameSettingDataTable = DirectCast(Me.dgvNameList.DataSource, RhythmDBDataSet.NameSettingDataTable)
+                DropBlankNames(dtTmpNameSetting)
                 taNameSetting.Update(dtTmpNameSetting)
             End If
 

@@ -367,6 +367,9 @@ Public Class frmRegOwnerInfo
         Try
             ' Commit the cell being edited so its value reaches the DataTable before Update.
             Me.dgvNameList.EndEdit()
+            ' Leaving the current cell keeps Mono's grid from moving it onto the new row (and so adding
+            ' a row) while rows are deleted below.
+            Me.dgvNameList.CurrentCell = Nothing
             ' Only the Job and Reason grids are handled with a Delete check column here. Checked
             ' rows are selected, then removed.
             If dspStat = EnumDef.DispStatus.JobDisp Or dspStat = EnumDef.DispStatus.ReasonDisp Then
@@ -379,7 +382,7 @@ Public Class frmRegOwnerInfo
                     ' The new-entry placeholder row cannot be removed, so it is skipped.
                     If dgvSelectedRow.IsNewRow = True Then
                     Else
-                        Me.dgvNameList.Rows.Remove(dgvSelectedRow)
+                        DirectCast(dgvSelectedRow.DataBoundItem, DataRowView).Delete()
                     End If
                 Next
             End If
@@ -387,10 +390,14 @@ Public Class frmRegOwnerInfo
             ' With no bound table there is nothing to save.
             If Not Me.dgvNameList.DataSource Is Nothing Then                'データゲートビューデータソースが空でない場合
                 dtNameSetting = Me.dgvNameList.DataSource                   'DataTableを取得
+                DropBlankNames(dtNameSetting)
 
                 adpNameSetting.Update(dtNameSetting)                            'SQLのUpdateを実行
                 ' Unbind after saving so the next page binds its own table.
                 Me.dgvNameList.DataSource = Nothing
+                ' Nothing typed into an unbound list would be saved; Mono's grid also stays stuck in
+                ' its new row once that is entered unbound. Binding a list gives the new row back.
+                Me.dgvNameList.AllowUserToAddRows = False
             End If
         Catch ex As Exception
             Throw
@@ -433,26 +440,6 @@ Public Class frmRegOwnerInfo
 
             '名称マスタ読込
             adpNameSetting.FillByNameDiv(dtNameSetting, bytNameDiv)
-
-            ' 追加行の区分とIDはテーブル側でも設定する（DefaultValuesNeeded が発生しない環境でも
-            ' 主キーが空にならないように）。IDは削除予定の行も含めた最大値＋１。
-            dtNameSetting.NameDivColumn.DefaultValue = bytNameDiv
-            AddHandler dtNameSetting.TableNewRow, _
-                Sub(sender As Object, e As DataTableNewRowEventArgs)
-                    Dim intMaxNameID As Integer = 0
-                    Dim objNameID As Object
-                    For Each rowName As DataRow In e.Row.Table.Rows
-                        If rowName.RowState = DataRowState.Deleted Then
-                            objNameID = rowName("NameID", DataRowVersion.Original)
-                        Else
-                            objNameID = rowName("NameID")
-                        End If
-                        If Not objNameID Is DBNull.Value AndAlso CInt(objNameID) > intMaxNameID Then
-                            intMaxNameID = CInt(objNameID)
-                        End If
-                    Next
-                    e.Row("NameID") = intMaxNameID + 1
-                End Sub
 
             ' 列を作り直す（行の検証で件数制限に掛からないよう、一時的にイベントを外す）
             RemoveHandler Me.dgvNameList.RowValidating, AddressOf Me.dgvNameList_RowValidating
@@ -525,6 +512,10 @@ Public Class frmRegOwnerInfo
 
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click, cmdBack.Click
         Try
+            ' Under Mono the form loses the focus when the button is clicked while a name is being
+            ' typed in the grid (the grid's editor is hidden while it has the focus), and later
+            ' clicks give it to no control; the clicked button takes it back.
+            CType(sender, Button).Focus()
             Select Case dspStat
                 Case EnumDef.DispStatus.OwnerDisp
                     Call EntryOwnerInfo()
@@ -662,6 +653,7 @@ Public Class frmRegOwnerInfo
             Case "NameStr", "StepPatternName", "TodoTitle"
                 dgv.ImeMode = Windows.Forms.ImeMode.On                              '各項目名
         End Select
+        AddNameRow(dgv, e, AddressOf dgvNameList_DefaultValuesNeeded, AddressOf dgvNameList_RowValidating)
     End Sub
     Private Sub dgvNameList_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvNameList.DefaultValuesNeeded
         Dim MaxNameID As Integer

@@ -80,4 +80,22 @@ Friend Module Dialogs
         box.Text = text
         box.Modified = True
     End Sub
+
+    ''' <summary>
+    ''' Clicks the name cell of a name list's new row, as the mouse does, and types a name there.
+    ''' </summary>
+    Sub TypeNewName(ByVal grid As DataGridView, ByVal name As String)
+        Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(grid.Columns("NameStr").Index, grid.NewRowIndex, False)
+        GetType(DataGridView).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+            .Invoke(grid, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)})
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = name
+    End Sub
+
+    ''' <summary>
+    ''' The names a name list shows, its new row as "".
+    ''' </summary>
+    Function GridNames(ByVal grid As DataGridView) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(r.Cells("NameStr").Value)).ToArray()
+    End Function
 End Module

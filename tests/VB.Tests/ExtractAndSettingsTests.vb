@@ -152,15 +152,29 @@ Public Class ExtractAndSettingsTests
         grid.NotifyCurrentCellDirty(True)
         grid.EndEdit()
         Application.DoEvents()
-        Answer(DialogResult.Yes)
         grid.CurrentCell = grid.Rows(1).Cells("NameStr")
         frm.btnMasterSave.Focus()
+        SaveNames(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the name list shown, answering Yes.
+    ''' </summary>
+    Private Shared Sub SaveNames(ByVal frm As frmMain)
+        Answer(DialogResult.Yes)
         frm.btnMasterSave.PerformClick()
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' The names a pick list offers.
+    ''' </summary>
+    Private Shared Function Offered(ByVal cbo As ComboBox) As String()
+        Return cbo.Items.Cast(Of Object)().Select(Function(x) cbo.GetItemText(x)).ToArray()
+    End Function
+
     <Fact>
-    Public Sub ANameEditedInTheOccupationListIsSavedAndOfferedOnTheBasicDataTab()
+    Public Sub NamesEditedAddedAndDeletedInTheOccupationListAreSavedAndOffered()
         Dim frm As frmMain = NameListTabOver({1, 1, "自営業"}, {1, 2, "学生"})
         frm.btnSelectOccupation.PerformClick()
         RenameFirstAndSave(frm, "会社員")
@@ -169,12 +183,39 @@ Public Class ExtractAndSettingsTests
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 1)
         Assert.Equal(2, names.Rows.Count)
         Assert.Equal("会社員", names.Rows(0)("NameStr"))
-        Assert.Contains("会社員", frm.cboOccupation.Items.Cast(Of Object)().Select(Function(x) frm.cboOccupation.GetItemText(x)))
+        Assert.Contains("会社員", Offered(frm.cboOccupation))
+
+        ' A name typed into the new row, then one ticked 削除, each saved and the list switched.
+        TypeNewName(frm.dgvNameList, "主婦")
+        SaveNames(frm)
+        frm.btnSelectMedia.PerformClick()
+        frm.btnSelectOccupation.PerformClick()
+        frm.dgvNameList.Rows(1).Cells("Delete").Value = True
+        SaveNames(frm)
+        frm.btnSelectMedia.PerformClick()
+        frm.btnSelectOccupation.PerformClick()
+        Assert.Equal({"会社員", "主婦", ""}, GridNames(frm.dgvNameList))
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 1)
+        Assert.Equal({"1 1 会社員", "1 3 主婦"}, names.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal({"", "会社員", "主婦"}, Offered(frm.cboOccupation))
         frm.Close()
     End Sub
 
     <Fact>
-    Public Sub AQuestionnaireItemAndAnAnswerForItAreRenamedSavedAndOffered()
+    Public Sub TheConditionListTakesNoMoreThanTenNames()
+        Dim frm As frmMain = NameListTabOver(Enumerable.Range(1, 9).Select(Function(i) New Object() {3, i, "状況" & i}).ToArray())
+        frm.btnSelectCondition.PerformClick()
+        TypeNewName(frm.dgvNameList, "状況10")
+        Assert.Equal(-1, frm.dgvNameList.NewRowIndex)
+        SaveNames(frm)
+        Dim names As New RhythmDBDataSet.NameSettingDataTable
+        Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 3)
+        Assert.Equal("状況10", names.Rows(9)("NameStr"))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AQuestionnaireItemAndItsAnswersAreRenamedAddedDeletedAndOffered()
         Dim frm As frmMain = NameListTabOver({20, 1, "趣味"}, {20, 2, "職歴"}, {21, 1, "釣り"}, {21, 2, "登山"})
         frm.btnSelectEnqueteItem.PerformClick()
         RenameFirstAndSave(frm, "休日")
@@ -187,7 +228,16 @@ Public Class ExtractAndSettingsTests
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 21)
         Assert.Equal("読書", names.Rows(0)("NameStr"))
         Assert.Equal("休日", frm.lblTitle_Unquete1.Text)
-        Assert.Contains("読書", frm.cboUnquete1.Items.Cast(Of Object)().Select(Function(x) frm.cboUnquete1.GetItemText(x)))
+        Assert.Contains("読書", Offered(frm.cboUnquete1))
+
+        ' An answer typed into the new row and one ticked 削除 are saved together.
+        TypeNewName(frm.dgvNameList, "囲碁")
+        frm.dgvNameList.Rows(1).Cells("Delete").Value = True
+        SaveNames(frm)
+        frm.cboItemSelect.SelectedIndex = 1
+        frm.cboItemSelect.SelectedIndex = 0
+        Assert.Equal({"読書", "囲碁", ""}, GridNames(frm.dgvNameList))
+        Assert.Equal({"", "読書", "囲碁"}, Offered(frm.cboUnquete1))
         frm.Close()
     End Sub
 

@@ -11,20 +11,15 @@ Public Class StartTests
         Return New ControlTableAdapter().GetDataByKeyword(keyword).Rows(0)("value")
     End Function
 
-    Private Shared Function Names(ByVal nameDiv As Byte) As String()
+    ''' <summary>The stored names of the lists as "NameDiv NameID NameStr".</summary>
+    Private Shared Function Names(ByVal ParamArray nameDivs As Byte()) As String()
         Dim dt As New RhythmDBDataSet.NameSettingDataTable
-        Dim adp As New NameSettingTableAdapter()
-        adp.FillByNameDiv(dt, nameDiv)
-        Return dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("NameStr"))).ToArray()
+        Dim adp As New NameSettingTableAdapter() With {.ClearBeforeFill = False}
+        For Each nameDiv As Byte In nameDivs
+            adp.FillByNameDiv(dt, nameDiv)
+        Next
+        Return dt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)).ToArray()
     End Function
-
-    ''' <summary>Adds a name to the page's list (the table its grid edits).</summary>
-    Private Shared Sub AddName(ByVal f As frmRegOwnerInfo, ByVal name As String)
-        Dim dt As DataTable = CType(f.dgvNameList.DataSource, DataTable)
-        Dim row As DataRow = dt.NewRow()
-        row("NameStr") = name
-        dt.Rows.Add(row)
-    End Sub
 
     <Fact>
     Public Sub WrongProductIdRefusedThenFreeEditionOwnerWizardAndMainWindow()
@@ -64,16 +59,29 @@ Public Class StartTests
         Assert.Equal("千代田区千代田", wiz.txtOwnerAddress2.Text)
         wiz.cmdNext.PerformClick()
 
-        AddName(wiz, "会社員")
+        ' Each page's list: a name typed into the new row is stored, a new row left blank is not,
+        ' going back shows the stored names and a new row, and a name ticked 削除 is deleted.
+        TypeNewName(wiz.dgvNameList, "会社員")
+        ' 進む is clicked while the name is being typed; a click on the next list still focuses it.
+        wiz.dgvNameList.EditingControl.Focus()
+        wiz.cmdNext.Select()
         wiz.cmdNext.PerformClick()
-        AddName(wiz, "チラシ")
+        wiz.dgvNameList.Select()
+        Assert.True(wiz.dgvNameList.Focused)
+        TypeNewName(wiz.dgvNameList, "")
+        wiz.cmdBack.PerformClick()
+        Assert.Equal({"会社員", ""}, GridNames(wiz.dgvNameList))
+        TypeNewName(wiz.dgvNameList, "自営業")
+        wiz.dgvNameList.Rows(0).Cells("Delete").Value = True
         wiz.cmdNext.PerformClick()
-        AddName(wiz, "好きな色")
+        TypeNewName(wiz.dgvNameList, "チラシ")
+        wiz.cmdNext.PerformClick()
+        TypeNewName(wiz.dgvNameList, "好きな色")
         wiz.cmdNext.PerformClick()
         wiz.cboItemSelect.SelectedIndex = 0
-        AddName(wiz, "赤")
+        TypeNewName(wiz.dgvNameList, "赤")
         wiz.cmdNext.PerformClick()
-        AddName(wiz, "常連")
+        TypeNewName(wiz.dgvNameList, "常連")
         OnShown(Of Form)(Sub(box) box.Close(), wiz)
         wiz.cmdNext.PerformClick()
         Application.DoEvents()
@@ -82,11 +90,7 @@ Public Class StartTests
         Assert.Equal("100-0001", Stored("OwnerZipCode"))
         Assert.Equal("東京都", Stored("OwnerAddress1"))
         Assert.Equal("千代田区千代田", Stored("OwnerAddress2"))
-        Assert.Equal({"会社員"}, Names(1))
-        Assert.Equal({"チラシ"}, Names(2))
-        Assert.Equal({"好きな色"}, Names(20))
-        Assert.Equal({"赤"}, Names(21))
-        Assert.Equal({"常連"}, Names(3))
+        Assert.Equal({"1 2 自営業", "2 1 チラシ", "20 1 好きな色", "21 1 赤", "3 1 常連"}, Names(1, 2, 20, 21, 3))
         Dim main As frmMain = Application.OpenForms.OfType(Of frmMain)().Single()
         Assert.True(main.Visible)
         main.Close()
