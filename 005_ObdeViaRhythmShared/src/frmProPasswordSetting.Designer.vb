@@ -91,7 +91,6 @@ Partial Class frmProPasswordSetting
         'btnOK
         '
         Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOK.Location = New System.Drawing.Point(158, 114)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(97, 23)

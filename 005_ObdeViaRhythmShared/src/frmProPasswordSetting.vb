@@ -50,6 +50,10 @@ Public Class frmProPasswordSetting
         If Not m_Auth.setPasswdData(txtPasswd.Text) Then
             MessageBox_Rhythm.Show(m_Product, "パスワードのデータセット", EnumDef.MessageBoxTextMode.NgOperationInfomation)
             Me.DialogResult = Windows.Forms.DialogResult.None
+        Else
+            ' OK is given here, once the password is set, rather than by the button: Mono closes a
+            ' dialog as soon as its DialogResult is set, before this handler could refuse the input.
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
 
     End Sub

@@ -659,7 +659,8 @@ Partial Public Class frmMain
         body.Append(dgvMemberNote("NoteTitle", ri).Value)
         body.Append("%0D%0A%0D%0A")
         If dgvMemberNote("NoteDetail", ri).Value IsNot DBNull.Value Then
-            Dim strBody As String = CStr(dgvMemberNote("NoteDetail", ri).Value)
+            ' Under Mono the memo box gives LF line breaks, so they are made CR LF first.
+            Dim strBody As String = Utility.Lf_To_CrLf(CStr(dgvMemberNote("NoteDetail", ri).Value))
             ' Only CR LF pairs become %0D%0A; a lone CR or LF is passed on unchanged.
             strBody = Replace(strBody, vbCrLf, "%0D%0A")
             body.Append(strBody)

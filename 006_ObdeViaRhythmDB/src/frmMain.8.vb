@@ -113,6 +113,7 @@ Partial Public Class frmMain
                     txtZipCode.Modified = True
                     txtAddress2.Text = frm.Address
                     txtAddress2.Modified = True
+                    cboAddress1.Text = frm.Pref
                 End If
             End If
         End If
@@ -196,6 +197,7 @@ Partial Public Class frmMain
                 txtOfficeZipCode.Modified = True
                 txtOfficeAddress2.Text = frm.Address
                 txtOfficeAddress2.Modified = True
+                cboOfficeAddress1.Text = frm.Pref
             End If
         End If
 

@@ -496,8 +496,10 @@ Partial Public Class frmMain
                 If dlgZipSearch.ShowDialog = DialogResult.OK Then
                     Me.txtOwnerZipCode.Text = dlgZipSearch.ZipCode
                     Me.txtOwnerAddress2.Text = dlgZipSearch.Address
+                    Me.cboOwnerAddress1.Text = dlgZipSearch.Pref
                     Dim objControlTableAdapter As New RhythmDBDataSetTableAdapters.ControlTableAdapter
                     Call objControlTableAdapter.UpdateQuery(Me.txtOwnerZipCode.Text, "OwnerZipCode")
+                    Call objControlTableAdapter.UpdateQuery(Me.cboOwnerAddress1.Text, "OwnerAddress1")
                     Call objControlTableAdapter.UpdateQuery(Me.txtOwnerAddress2.Text, "OwnerAddress2")
                 End If
             End If

@@ -578,6 +578,10 @@ Public Class frmRegOwnerInfo
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                         txtOwnerZipCode.Text = .ZipCode
                         txtOwnerAddress2.Text = .Address
+                        cboOwnerAddress1.Text = .Pref
+                        ' Set from code, so marked as edits for EntryOwnerInfo to write them.
+                        txtOwnerZipCode.Modified = True
+                        txtOwnerAddress2.Modified = True
                     End If
                 End With
             End If

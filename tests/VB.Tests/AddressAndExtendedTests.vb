@@ -41,6 +41,18 @@ Public Class AddressAndExtendedTests
     Public Sub PostalCodeAndAddressLookUpsAndLinks()
         Dim frm As frmMain = OpenMain()
         AddZipCodes()
+        Dim stored = Function(keys As String()) keys.Select(Function(k) CStr(New ControlTableAdapter().GetDataByKeyword(k).Rows(0)("value")))
+
+        ' owner registration: address to code; the code and prefecture chosen are saved with it
+        Dim wiz As New frmRegOwnerInfo()
+        wiz.Show()
+        TypeIn(wiz.txtOwnerName, "山田太郎")
+        wiz.txtOwnerAddress2.Text = "大通西"
+        ChooseFirstZip()
+        wiz.btnSearch_OwnerZipCode.PerformClick()
+        wiz.cmdNext.PerformClick()
+        Assert.Equal({"060-0042", "北海道", "札幌市中央区大通西"}, stored({"OwnerZipCode", "OwnerAddress1", "OwnerAddress2"}))
+        wiz.Close()
 
         ' owner (tab 0)
         frm.utcRhythmSales.SelectedIndex = 0
@@ -50,11 +62,12 @@ Public Class AddressAndExtendedTests
         Assert.Equal("千代田区千代田", frm.txtOwnerAddress2.Text)
         Assert.Equal("千代田区千代田", New ControlTableAdapter().GetDataByKeyword("OwnerAddress2").Rows(0)("value"))
         Find(Of TextBox)(frm, "txtOwnerZipCode").Text = ""
-        frm.cboOwnerAddress1.Text = "北海道"
+        frm.cboOwnerAddress1.Text = ""
         frm.txtOwnerAddress2.Text = "大通西"
         ChooseFirstZip()
         frm.btnSearch_OwnerZipCode.PerformClick()
         Assert.Equal("060-0042", Find(Of TextBox)(frm, "txtOwnerZipCode").Text)
+        Assert.Equal({"060-0042", "北海道"}, stored({"OwnerZipCode", "OwnerAddress1"}))
 
         ' home: code to address, then address to code
         frm.utcRhythmSales.SelectedIndex = 1
@@ -66,10 +79,11 @@ Public Class AddressAndExtendedTests
         Assert.Equal("千代田区千代田", frm.txtAddress2.Text)
         frm.txtZipCode.Text = ""
         frm.txtAddress2.Text = "札幌市中央区大通西５丁目"
-        frm.cboAddress1.Text = "北海道"
+        frm.cboAddress1.Text = ""
         ChooseFirstZip()
         frm.btnSearch_ZipCode.PerformClick()
         Assert.Equal("060-0042", frm.txtZipCode.Text)
+        Assert.Equal("北海道", frm.cboAddress1.Text)
         Assert.Equal("札幌市中央区大通西", frm.txtAddress2.Text)
 
         ' office
@@ -78,10 +92,11 @@ Public Class AddressAndExtendedTests
         Assert.Equal("北海道", frm.cboOfficeAddress1.Text)
         frm.txtOfficeZipCode.Text = ""
         Find(Of TextBox)(frm, "txtOfficeAddress2").Text = "千代田区"
-        frm.cboOfficeAddress1.Text = "東京都"
+        frm.cboOfficeAddress1.Text = ""
         ChooseFirstZip()
         frm.btnSearch_OfficeZipCode.PerformClick()
         Assert.Equal("100-0001", frm.txtOfficeZipCode.Text)
+        Assert.Equal("東京都", frm.cboOfficeAddress1.Text)
 
         ' links
         frm.btnShow_Map.PerformClick()

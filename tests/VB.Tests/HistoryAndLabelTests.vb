@@ -44,7 +44,7 @@ Public Class HistoryAndLabelTests
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".txt")
         IO.File.WriteAllText(file, "x")
         Dim earlier As Date = Date.Today.AddDays(-3)
-        EnterMemo(earlier, "初回来店", "カット", file)
+        EnterMemo(earlier, "初回来店", "カット" & vbLf & "ブロー", file)
         frm.btnInputHistoryMemo.PerformClick()
         EnterMemo(Date.Today, "電話", "予約")
         frm.btnInputHistoryMemo.PerformClick()
@@ -77,7 +77,7 @@ Public Class HistoryAndLabelTests
                              Select New Drawing.Point(x, y)).First()
         cal.GetDayFromPoint(cell).Activated = True
         Assert.Equal("初回来店", CStr(frm.dgvMemberNote.SelectedRows(0).Cells("NoteTitle").Value))
-        Assert.Equal("カット", frm.txtMemberNoteDetails.Text)
+        Assert.Equal("カット" & vbLf & "ブロー", frm.txtMemberNoteDetails.Text)
         Dim clicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         clicked.Invoke(frm.lnkMemoFilePath, {New LinkLabelLinkClickedEventArgs(frm.lnkMemoFilePath.Links(0))})
         Assert.Equal(file, Opened().Trim())
@@ -86,7 +86,7 @@ Public Class HistoryAndLabelTests
         frm.btnMemoMail.PerformClick()
         Dim mail As String = Opened()
         Assert.StartsWith("mailto:?subject=山田太郎 様のメモ&body=日付: " & earlier.ToString("yyyy/MM/dd"), mail)
-        Assert.Contains("カット", mail)
+        Assert.Contains("カット%0D%0Aブロー", mail)
 
         ' Print the memos: the report viewer under MDIParent shows their texts.
         frm.btnMemoReport.PerformClick()
@@ -98,7 +98,7 @@ Public Class HistoryAndLabelTests
         Assert.Equal("MDIParent", report.MdiParent.Name)
         Dim texts As String() = report.Viewer.Document.Pages.SelectMany(Function(p) p.Items).Select(Function(i) i.Text).ToArray()
         Assert.Contains("電話予約", texts)
-        Assert.Contains("カット", texts)
+        Assert.Contains("カット" & vbLf & "ブロー", texts)
         Assert.Contains(earlier.ToString("yyyy/MM/dd"), texts)
         report.MdiParent.Close()
 

@@ -98,6 +98,7 @@ Public Class MaintenanceTests
         Assert.Equal("インポート成功", CStr(row.Cells("Result").Value))
         Assert.Equal("ﾔﾏﾀﾞ ﾀﾛｳ", CStr(Sql("SELECT CustomerKana FROM Customer WHERE CustomerNo = 2")))
         Assert.Equal("東京都", CStr(Sql("SELECT Address1 FROM Customer WHERE CustomerNo = 2")))
+        Assert.Equal("19800402", CStr(Sql("SELECT Birthday FROM Customer WHERE CustomerNo = 2")))
         dlg.Close()
         frm.Close()
     End Sub

@@ -44,16 +44,20 @@ Public Class PasswordTests
     Public Sub ProPasswordMustBe8To20CharactersAndConfirmed()
         Dim auth As New ProAuthentication()
         Dim refusals As New List(Of Boolean)
-        OnShown(Of frmProPasswordSetting)(Sub(f)
-                                             For Each pair In {({"abcdefg", "abcdefg"}), ({"abcdefghijklmnopqrstu", "abcdefghijklmnopqrstu"}), ({"abcdefgh", "abcdefgX"})}
-                                                 Find(Of TextBox)(f, "txtPasswd").Text = pair(0)
-                                                 Find(Of TextBox)(f, "txtPasswdConfirm").Text = pair(1)
-                                                 refusals.Add(ClickExpectingMessage(f, "btnOK") AndAlso f.Visible)
-                                             Next
-                                             Find(Of TextBox)(f, "txtPasswd").Text = "abcdefghijklmnopqrst"
-                                             Find(Of TextBox)(f, "txtPasswdConfirm").Text = "abcdefghijklmnopqrst"
-                                             Find(Of Button)(f, "btnOK").PerformClick()
-                                         End Sub)
+        Dim pairs As String()() = {({"abcdefg", "abcdefg"}), ({"abcdefghijklmnopqrstu", "abcdefghijklmnopqrstu"}), ({"abcdefgh", "abcdefgX"}), ({"abcdefghijklmnopqrst", "abcdefghijklmnopqrst"})}
+        ' Each input is given to the dialog still open after the one before was refused.
+        Dim enter As Action(Of Integer) = Nothing
+        enter = Sub(i) OnShown(Of frmProPasswordSetting)(Sub(f)
+                                                            Find(Of TextBox)(f, "txtPasswd").Text = pairs(i)(0)
+                                                            Find(Of TextBox)(f, "txtPasswdConfirm").Text = pairs(i)(1)
+                                                            If i = pairs.Length - 1 Then
+                                                                Find(Of Button)(f, "btnOK").PerformClick()
+                                                            Else
+                                                                refusals.Add(ClickExpectingMessage(f, "btnOK"))
+                                                                enter(i + 1)
+                                                            End If
+                                                        End Sub)
+        enter(0)
         Dim frm As New frmProPasswordSetting(EnumDef.ProductName.RhythmDB, auth)
         Assert.Equal(DialogResult.OK, frm.ShowDialog())
         Assert.Equal({True, True, True}, refusals.ToArray())
