@@ -444,6 +444,8 @@ Partial Public Class frmMain
         ' Rows are ordered by ActDate, then LineNo; the code at the end of this method selects the
         ' last row of this order.
         dv.Sort = "ActDate,LineNo"
+        ' The grid's window exists before binding: Mono drops generated columns when it is created.
+        Dim hwndNote As IntPtr = dgvMemberNote.Handle
         dgvMemberNote.DataSource = dv
         dgvMemberNote.AllowUserToResizeRows = False
 

@@ -20,6 +20,8 @@ Partial Public Class frmMain
         Dim dvCustomer As New DataView()
         dvCustomer.Table = dtCustomer
         dvCustomer.Sort = "CustomerKana"
+        ' The grid's window exists before binding: Mono drops generated columns when it is created.
+        Dim hwndSearch As IntPtr = dgvMemberSearch.Handle
         dgvMemberSearch.DataSource = dvCustomer
 
         ''' GridView の 列を 変更 する

@@ -50,6 +50,7 @@ Public Class CustomerTests
         frm.utcRhythmSales.SelectedIndex = 1
         Application.DoEvents()
         FlyOut(frm, "会員検索")
+        Assert.Equal({"顧客名"}, Headers(frm.dgvMemberSearch))
         Assert.True(frm.btnMemberSearch_Sa.Visible)
         frm.btnMemberSearch_Sa.PerformClick()
         Assert.Equal("佐藤,鈴木", Names(frm.dgvMemberSearch))

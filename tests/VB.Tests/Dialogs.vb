@@ -98,4 +98,11 @@ Friend Module Dialogs
     Function GridNames(ByVal grid As DataGridView) As String()
         Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(r.Cells("NameStr").Value)).ToArray()
     End Function
+
+    ''' <summary>
+    ''' The headers of the columns a grid shows, in their order on screen.
+    ''' </summary>
+    Function Headers(ByVal grid As DataGridView) As String()
+        Return grid.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.HeaderText).ToArray()
+    End Function
 End Module

@@ -49,6 +49,7 @@ Public Class HistoryAndLabelTests
         EnterMemo(Date.Today, "電話", "予約")
         frm.btnInputHistoryMemo.PerformClick()
         Assert.Equal({"初回来店", "電話"}, NoteTitles(frm))
+        Assert.Equal({"削除", "日付", "件  名"}, Headers(frm.dgvMemberNote))
         Assert.Equal(Infragistics.Win.DefaultableBoolean.True, frm.uclRhythmSales1.GetDayLook(earlier, False).Appearance.FontData.Bold)
         Assert.Equal(Drawing.Color.Red, frm.uclRhythmSales1.GetDayLook(Date.Today, False).Appearance.ForeColor)
 
@@ -60,6 +61,7 @@ Public Class HistoryAndLabelTests
                                    End Sub)
         frm.cnsMemberNoteModify.PerformClick()
         Assert.Equal({"初回来店", "電話予約"}, NoteTitles(frm))
+        Assert.Equal({"削除", "日付", "件  名"}, Headers(frm.dgvMemberNote))
 
         ' Save; the memos are in the database.
         Answer(DialogResult.Yes)
