@@ -13,6 +13,9 @@ Public Class frmProPasswordSetting
 
         ' この呼び出しは、Windows フォーム デザイナで必要です。
         InitializeComponent()
+        ' Cancel is given by btnCancel_Click once the user confirms, not by the button (nor by Mono's
+        ' CancelButton setter): Mono closes a dialog as soon as a button sets its DialogResult.
+        btnCancel.DialogResult = Windows.Forms.DialogResult.None
 
         m_Product = Product
         m_Auth = Auth
@@ -63,6 +66,8 @@ Public Class frmProPasswordSetting
         If MessageBox_Rhythm.Show(m_Product, "パスワードの設定は必須です。パスワードを設定しないままログインすこるとはできません。" & vbCrLf & _
                                      "パスワードの設定をキャンセルしてよろしいですか?", MessageBoxButtons.YesNo, EnumDef.MessageBoxIconMode.Question) = Windows.Forms.DialogResult.No Then
             Me.DialogResult = Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End If
     End Sub
 

@@ -61,7 +61,7 @@ Public Class frmDataExtractCondition
             row.Item("Id") = condItem.Id
             ' With no previous selection, every row starts unchecked.
             If selectItemList IsNot Nothing _
-                    AndAlso Array.IndexOf(selectItemList, condItem.Id) <> -1 Then
+                    AndAlso Array.IndexOf(selectItemList, CInt(condItem.Id)) <> -1 Then
                 row.Item("Check") = True
             Else
                 row.Item("Check") = False

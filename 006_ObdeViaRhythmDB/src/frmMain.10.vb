@@ -221,6 +221,9 @@ Partial Public Class frmMain
                 Me.dgvNameList.Tag = Me.cboItemSelect.SelectedValue + 20
                 Me.dgvNameList.DataSource = dtEnquete
                 dgvNameList_Init(DispStatus.DispItem)
+                ' A list shown full offers no new row: the size rule, which RowValidating applies on
+                ' leaving a row where the grid raises it (Mono's does not), runs as the list is shown.
+                dgvNameList_RowValidating(dgvNameList, New DataGridViewCellCancelEventArgs(0, 0))
 
                 Me.dgvNameList.EditMode = DataGridViewEditMode.EditOnEnter
 

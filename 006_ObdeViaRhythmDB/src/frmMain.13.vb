@@ -604,6 +604,9 @@ Partial Public Class frmMain
             ' This commits a checkbox still in edit, so a box just ticked counts as marked for
             ' deletion.
             dgvMemberNote.EndEdit()
+            ' Under Mono a memo edited through the cells stays an open edit of the current row until
+            ' the binding ends it, and Update would not see it.
+            dgvMemberNote.BindingContext(dgvMemberNote.DataSource).EndCurrentEdit()
 
             '削除行を収集する
             Dim alDeleteTarget As New ArrayList()

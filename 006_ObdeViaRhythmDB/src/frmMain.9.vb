@@ -643,6 +643,9 @@ Partial Public Class frmMain
         dgvNameList.DataSource = dtName
 
         dgvNameList_Init(EnumDef.DispStatus.Occupation)
+        ' A list shown full offers no new row: the size rule, which RowValidating applies on leaving
+        ' a row where the grid raises it (Mono's does not), runs as the list is shown.
+        dgvNameList_RowValidating(dgvNameList, New DataGridViewCellCancelEventArgs(0, 0))
 
         dgvNameList.EditMode = DataGridViewEditMode.EditOnEnter
 

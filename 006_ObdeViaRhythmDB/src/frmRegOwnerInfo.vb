@@ -497,6 +497,8 @@ Public Class frmRegOwnerInfo
             Next
 
             Me.dgvNameList.DataSource = dtNameSetting
+            ' 件数が上限に達している一覧には新しい行を出さない（Mono のグリッドは RowValidating を起こさない）
+            dgvNameList_RowValidating(dgvNameList, New DataGridViewCellCancelEventArgs(0, 0))
         Catch ex As Exception
             Throw
         End Try

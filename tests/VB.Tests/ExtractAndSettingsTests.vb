@@ -99,6 +99,17 @@ Public Class ExtractAndSettingsTests
                                             End Sub)
         frm.chkCondSex.Checked = True
         Assert.Equal("女性,法人", frm.lblCondSex.Text)
+        ' Opened again, the dialog shows the choice ticked.
+        Dim ticked As New List(Of String)
+        OnShown(Of frmDataExtractCondition)(Sub(pick)
+                                                For Each r As DataGridViewRow In Find(Of DataGridView)(pick, "dgvCond").Rows
+                                                    If CBool(r.Cells("Check").Value) Then ticked.Add(CStr(r.Cells("Moji").Value))
+                                                Next
+                                                Find(Of Button)(pick, "btnReturn").PerformClick()
+                                            End Sub)
+        frm.btnCondSex.PerformClick()
+        Assert.Equal({"女性", "法人"}, ticked)
+        Assert.Equal("女性,法人", frm.lblCondSex.Text)
         Dim copied As String = ""
         Dim names As List(Of String) = Extract(frm, Sub(result)
                                                         result.dgvExtract.SelectAll()
@@ -211,6 +222,11 @@ Public Class ExtractAndSettingsTests
         Dim names As New RhythmDBDataSet.NameSettingDataTable
         Call New RhythmDBDataSetTableAdapters.NameSettingTableAdapter().FillByNameDiv(names, 3)
         Assert.Equal("状況10", names.Rows(9)("NameStr"))
+        ' Shown again, the full list offers no new row.
+        frm.btnSelectMedia.PerformClick()
+        frm.btnSelectCondition.PerformClick()
+        Assert.Equal(10, frm.dgvNameList.RowCount)
+        Assert.Equal(-1, frm.dgvNameList.NewRowIndex)
         frm.Close()
     End Sub
 

@@ -53,16 +53,6 @@ Public Class HistoryAndLabelTests
         Assert.Equal(Infragistics.Win.DefaultableBoolean.True, frm.uclRhythmSales1.GetDayLook(earlier, False).Appearance.FontData.Bold)
         Assert.Equal(Drawing.Color.Red, frm.uclRhythmSales1.GetDayLook(Date.Today, False).Appearance.ForeColor)
 
-        ' Edit today's memo from the context menu.
-        OnShown(Of frmHistoryMemo)(Sub(f)
-                                       f.txtSubject.Text = "電話予約"
-                                       f.txtSubject.Modified = True
-                                       f.btnEntryItem.PerformClick()
-                                   End Sub)
-        frm.cnsMemberNoteModify.PerformClick()
-        Assert.Equal({"初回来店", "電話予約"}, NoteTitles(frm))
-        Assert.Equal({"削除", "日付", "件  名"}, Headers(frm.dgvMemberNote))
-
         ' Save; the memos are in the database.
         Answer(DialogResult.Yes)
         frm.btnTab4Save.PerformClick()
@@ -70,7 +60,22 @@ Public Class HistoryAndLabelTests
         Dim adp As New RhythmDBDataSetTableAdapters.CustomerNoteTableAdapter
         Dim id As Integer = CInt(frm.dgvMemberNote.Rows(0).Cells("CustomerID").Value)
         adp.FillByCustomerID(notes, id)
-        Assert.Equal({"初回来店", "電話予約"}, notes.Select("", "LineNo").Select(Function(r) CStr(r("NoteTitle"))).ToArray())
+        Assert.Equal({"初回来店", "電話"}, notes.Select("", "LineNo").Select(Function(r) CStr(r("NoteTitle"))).ToArray())
+
+        ' Edit the first stored memo from the context menu and save the edit.
+        frm.dgvMemberNote.CurrentCell = frm.dgvMemberNote.Rows(0).Cells("NoteTitle")
+        OnShown(Of frmHistoryMemo)(Sub(f)
+                                       f.txtSubject.Text = "初回カット"
+                                       f.txtSubject.Modified = True
+                                       f.btnEntryItem.PerformClick()
+                                   End Sub)
+        frm.cnsMemberNoteModify.PerformClick()
+        Assert.Equal({"初回カット", "電話"}, NoteTitles(frm))
+        Assert.Equal({"削除", "日付", "件  名"}, Headers(frm.dgvMemberNote))
+        Answer(DialogResult.Yes)
+        frm.btnTab4Save.PerformClick()
+        adp.FillByCustomerID(notes, id)
+        Assert.Equal({"初回カット", "電話"}, notes.Select("", "LineNo").Select(Function(r) CStr(r("NoteTitle"))).ToArray())
 
         ' A click on the earlier day in the calendar selects its memo; its file goes to the desktop.
         Dim cal As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti = Find(Of Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti)(frm, "umvmRecordCalender")
@@ -78,7 +83,7 @@ Public Class HistoryAndLabelTests
                              Let d = cal.GetDayFromPoint(New Drawing.Point(x, y)) Where d IsNot Nothing AndAlso d.Date = earlier
                              Select New Drawing.Point(x, y)).First()
         cal.GetDayFromPoint(cell).Activated = True
-        Assert.Equal("初回来店", CStr(frm.dgvMemberNote.SelectedRows(0).Cells("NoteTitle").Value))
+        Assert.Equal("初回カット", CStr(frm.dgvMemberNote.SelectedRows(0).Cells("NoteTitle").Value))
         Assert.Equal("カット" & vbLf & "ブロー", frm.txtMemberNoteDetails.Text)
         Dim clicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         clicked.Invoke(frm.lnkMemoFilePath, {New LinkLabelLinkClickedEventArgs(frm.lnkMemoFilePath.Links(0))})
@@ -99,7 +104,7 @@ Public Class HistoryAndLabelTests
         Dim report As frmReport = Application.OpenForms.OfType(Of frmReport)().First()
         Assert.Equal("MDIParent", report.MdiParent.Name)
         Dim texts As String() = report.Viewer.Document.Pages.SelectMany(Function(p) p.Items).Select(Function(i) i.Text).ToArray()
-        Assert.Contains("電話予約", texts)
+        Assert.Contains("初回カット", texts)
         Assert.Contains("カット" & vbLf & "ブロー", texts)
         Assert.Contains(earlier.ToString("yyyy/MM/dd"), texts)
         report.MdiParent.Close()
@@ -109,7 +114,7 @@ Public Class HistoryAndLabelTests
         Answer(DialogResult.Yes)
         frm.btnTab4Save.PerformClick()
         adp.FillByCustomerID(notes, id)
-        Assert.Equal({"電話予約"}, notes.Select().Select(Function(r) CStr(r("NoteTitle"))).ToArray())
+        Assert.Equal({"電話"}, notes.Select().Select(Function(r) CStr(r("NoteTitle"))).ToArray())
         frm.Close()
     End Sub
 

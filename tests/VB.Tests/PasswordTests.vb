@@ -51,7 +51,10 @@ Public Class PasswordTests
                                                             Find(Of TextBox)(f, "txtPasswd").Text = pairs(i)(0)
                                                             Find(Of TextBox)(f, "txtPasswdConfirm").Text = pairs(i)(1)
                                                             If i = pairs.Length - 1 Then
-                                                                Find(Of Button)(f, "btnOK").PerformClick()
+                                                                ' No to the cancel question leaves the dialog open.
+                                                                Answer(DialogResult.No)
+                                                                Find(Of Button)(f, "btnCancel").PerformClick()
+                                                                OnShown(Of frmProPasswordSetting)(Sub(g) Find(Of Button)(g, "btnOK").PerformClick())
                                                             Else
                                                                 refusals.Add(ClickExpectingMessage(f, "btnOK"))
                                                                 enter(i + 1)
