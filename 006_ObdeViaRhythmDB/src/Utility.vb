@@ -186,11 +186,11 @@ Module Utility
     Public Sub AddNameRow(ByVal dgv As DataGridView, ByVal e As DataGridViewCellEventArgs, _
                           ByVal defaultValuesNeeded As DataGridViewRowEventHandler, _
                           ByVal rowValidating As DataGridViewCellCancelEventHandler)
-        If e.RowIndex <> dgv.NewRowIndex OrElse dgv.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Exit Sub
-        ' Mono's grid scrolls the moves below onto its last column by its hidden horizontal bar's
-        ' default range, though nothing is out of view, and 削除 goes out of sight; the range is none.
+        ' Mono's grid scrolls an entered cell and the moves below onto its last column by its hidden
+        ' horizontal bar's default range, though nothing is out of view, and 削除 goes out of sight; the range is none.
         Dim hbar As HScrollBar = dgv.Controls.OfType(Of HScrollBar)().First()
         If Not hbar.Visible Then hbar.Maximum = 0
+        If e.RowIndex <> dgv.NewRowIndex OrElse dgv.Rows(e.RowIndex).DataBoundItem IsNot Nothing Then Exit Sub
 
         ' The grid's own new row is taken away while the row is added, so that the grid adds none.
         dgv.AllowUserToAddRows = False
