@@ -158,10 +158,12 @@ Public Class Authentication
 
         Dim result As Authentication.ResultAuth = PasswordAuth(False)
         If result = Authentication.ResultAuth.Cancel Then
+            frm.Dispose()
             Return False
         End If
 
         Dim rtn As DialogResult = frm.ShowDialog()
+        frm.Dispose()
 
         If rtn = System.Windows.Forms.DialogResult.Cancel Then
             Return False
@@ -184,6 +186,7 @@ Public Class Authentication
         'パスワードが設定されているなら認証イベントを発生
         frm.CanPasswordDelete = blnCanPasswordDelete
         Dim rtn As DialogResult = frm.ShowDialog()
+        frm.Dispose()
 
         If rtn = System.Windows.Forms.DialogResult.OK Then
             Return ResultAuth.Ok
