@@ -1014,11 +1014,14 @@ Partial Public Class ImageRetouch
         End If
 
         '-----元画像コピー------
-        Gr.FillRectangle(New SolidBrush(Me.m_ImageBackColor), 0, 0, intMinRectW, intMinRectH)
+        Using brBack As New SolidBrush(Me.m_ImageBackColor)
+            Gr.FillRectangle(brBack, 0, 0, intMinRectW, intMinRectH)
+        End Using
         ' The fill has already painted the corners left open by rotation. The three-point overload
         ' then draws the source rotated into the box.
         If blnOutputFlg Then
             Gr.DrawImage(m_OriginImage(0), RectPoint)
+            Gr.Dispose()
         Else
             Gr.DrawImage(m_Image(0), 0, 0, intMinRectW, intMinRectH)
         End If
@@ -1036,38 +1039,41 @@ Partial Public Class ImageRetouch
         Dim JpegCodec As ImageCodecInfo
 
         bmpExport = Me.ResizeOutputImage(exportSize, m_Image(0))
-        SaveFormat = ImageFormat.Jpeg
-        Select Case exportImageFormat
-            Case ExportImageFormat_Enum.Bitmap
-                SaveFormat = ImageFormat.Bmp
-            Case ExportImageFormat_Enum.JPEG
-                SaveFormat = ImageFormat.Jpeg
-            Case ExportImageFormat_Enum.PNG
-                SaveFormat = ImageFormat.Png
-        End Select
+        Try
+            SaveFormat = ImageFormat.Jpeg
+            Select Case exportImageFormat
+                Case ExportImageFormat_Enum.Bitmap
+                    SaveFormat = ImageFormat.Bmp
+                Case ExportImageFormat_Enum.JPEG
+                    SaveFormat = ImageFormat.Jpeg
+                Case ExportImageFormat_Enum.PNG
+                    SaveFormat = ImageFormat.Png
+            End Select
 
-        If exportImageFormat = ExportImageFormat_Enum.JPEG Then
-            'JPEGエンコーダを取得し品質を指定して保存
-            JpegCodec = Nothing
-            ' The quality parameter needs the encoder overload of Save, so the JPEG encoder is
-            ' looked up by its format GUID.
-            For Each Codec As ImageCodecInfo In ImageCodecInfo.GetImageEncoders()
-                If Codec.FormatID = ImageFormat.Jpeg.Guid Then
-                    JpegCodec = Codec
-                    Exit For
-                End If
-            Next
-            QualityParam = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(m_intJpegQuality))
-            EncParams = New EncoderParameters(1)
-            EncParams.Param(0) = QualityParam
-            bmpExport.Save(strSaveFilePath, JpegCodec, EncParams)
-        Else
-            bmpExport.Save(strSaveFilePath, SaveFormat)
-        End If
-        ' SaveEvent is raised once for every file written.
-        OutputEventMessage(" SaveEvent(ファイル保存完了)")
-        RaiseEvent SaveEvent(Me, New System.EventArgs)
-        bmpExport.Dispose()
+            If exportImageFormat = ExportImageFormat_Enum.JPEG Then
+                'JPEGエンコーダを取得し品質を指定して保存
+                JpegCodec = Nothing
+                ' The quality parameter needs the encoder overload of Save, so the JPEG encoder is
+                ' looked up by its format GUID.
+                For Each Codec As ImageCodecInfo In ImageCodecInfo.GetImageEncoders()
+                    If Codec.FormatID = ImageFormat.Jpeg.Guid Then
+                        JpegCodec = Codec
+                        Exit For
+                    End If
+                Next
+                QualityParam = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(m_intJpegQuality))
+                EncParams = New EncoderParameters(1)
+                EncParams.Param(0) = QualityParam
+                bmpExport.Save(strSaveFilePath, JpegCodec, EncParams)
+            Else
+                bmpExport.Save(strSaveFilePath, SaveFormat)
+            End If
+            ' SaveEvent is raised once for every file written.
+            OutputEventMessage(" SaveEvent(ファイル保存完了)")
+            RaiseEvent SaveEvent(Me, New System.EventArgs)
+        Finally
+            bmpExport.Dispose()
+        End Try
     End Sub
     '----------------------------------------------------------------------
     'ログ用内部処理
@@ -1258,7 +1264,7 @@ Partial Public Class ImageRetouch
     Public Function OpenImageFile() As Boolean
         Dim dlgResult As DialogResult
         Dim Decoders() As ImageCodecInfo
-        Dim dlgOpen As OpenFileDialog
+        Dim dlgOpen As OpenFileDialog = Nothing
         Dim strFilter As String
         Dim i As Integer
         Dim bmpImg As Bitmap
@@ -1309,6 +1315,8 @@ Partial Public Class ImageRetouch
             OutputErrMessage(ex)
             lblStatus.Text = "読込に失敗"
             Throw New ApplicationException(ex.Message, ex)
+        Finally
+            If dlgOpen IsNot Nothing Then dlgOpen.Dispose()
         End Try
     End Function
 
@@ -1461,6 +1469,7 @@ Partial Public Class ImageRetouch
                 bmpTrim = New Bitmap(TrimRect.Width, TrimRect.Height)
                 grTrim = Graphics.FromImage(bmpTrim)
                 grTrim.DrawImage(m_Image(0), 0, 0, TrimRect, GraphicsUnit.Pixel)
+                grTrim.Dispose()
                 ' The crop is cut from the already rotated render. It becomes the new source and
                 ' the angle goes back to 0, so the rotation is not applied twice. Replacing the
                 ' source instead of drawing into it leaves the shared history snapshot intact.
@@ -1652,7 +1661,8 @@ Partial Public Class ImageRetouch
             Dim intHigh As Integer
             '描画画像がコントロール内に収まるよう調整
             intWidth = Me.Width
-            If StatusBar.Visible Then intHigh = CInt((Me.Width / m_OriginImage(0).Width) * m_OriginImage(0).Height) - StatusBar.Height
+            intHigh = CInt((Me.Width / m_OriginImage(0).Width) * m_OriginImage(0).Height)
+            If StatusBar.Visible Then intHigh = intHigh - StatusBar.Height
             If ToolBar.Visible AndAlso Not StatusBar.Visible Then
                 'ステータスバーなしでツールバーのみ
                 If intHigh > Me.Height - ToolBar.Height Then
@@ -1709,13 +1719,16 @@ Partial Public Class ImageRetouch
                     ' outline is likewise white with black dashes over it.
                     pn.Color = Color.White
                     pn.DashStyle = Drawing2D.DashStyle.Solid
-                    CanvasGr.FillRectangle(New SolidBrush(Color.FromArgb(100, Color.Yellow)), SelectRangeParam(0).X, SelectRangeParam(0).Y, SelectRangeParam(1).X, SelectRangeParam(1).Y)
+                    Using brSelect As New SolidBrush(Color.FromArgb(100, Color.Yellow))
+                        CanvasGr.FillRectangle(brSelect, SelectRangeParam(0).X, SelectRangeParam(0).Y, SelectRangeParam(1).X, SelectRangeParam(1).Y)
+                    End Using
                     CanvasGr.DrawRectangle(pn, SelectRangeParam(0).X, SelectRangeParam(0).Y, SelectRangeParam(1).X, SelectRangeParam(1).Y)
                     pn.Color = Color.Black
                     pn.DashStyle = Drawing2D.DashStyle.Dash
                     CanvasGr.DrawRectangle(pn, SelectRangeParam(0).X, SelectRangeParam(0).Y, SelectRangeParam(1).X, SelectRangeParam(1).Y)
                 End If
             End If
+            pn.Dispose()
         Catch ex As Exception
             OutputErrMessage(ex)
             Me.lblStatus.Text = "描画に失敗"
