@@ -140,7 +140,7 @@ Module Utility
             ' Sources of two characters or fewer keep it.
             If src.Length > 2 Then
 
-                If src.Chars(src.Length - 2).Equals(ControlChars.Cr) = False AndAlso _
+                If src.Chars(src.Length - 1).Equals(ControlChars.Cr) = False AndAlso _
                     src.Chars(src.Length - 1).Equals(ControlChars.Lf) = False Then
                     sb = sb.Remove(sb.Length - 2, 2)
                 End If
