@@ -109,8 +109,13 @@ Public Class frmDataExtract
 
             Case "URL"
                 lnkCell = DirectCast(dgv(e.ColumnIndex, e.RowIndex), DataGridViewLinkCell)
-                Process.Start(lnkCell.Value.ToString.Trim)
-                lnkCell.LinkVisited = True
+                Try
+                    Process.Start(lnkCell.Value.ToString.Trim)
+                    lnkCell.LinkVisited = True
+                Catch ex As Exception
+                    ' エラーメッセージ表示
+                    MsgBox(ex.Message)
+                End Try
 
         End Select
 
@@ -308,7 +313,12 @@ Public Class frmDataExtract
 
 
             ' メーラ起動
-            Process.Start(sbMailAddress.ToString)
+            Try
+                Process.Start(sbMailAddress.ToString)
+            Catch ex As Exception
+                ' エラーメッセージ表示
+                MsgBox(ex.Message)
+            End Try
         Else
             MessageBox_Rhythm.Show("送信対象のメールアドレスが選択されていません。", EnumDef.MessageBoxIconMode.Information)
         End If
