@@ -98,27 +98,30 @@ Public Class frmDataImport
                 CsvFieald.TextFieldType = FileIO.FieldType.Delimited
                 CsvFieald.SetDelimiters(",")
 
-                '１行目は列名なのでスキップ
-                If Me.chkTitleHeader.Checked = True Then
-                    ' chkTitleHeader is hidden and checked in the designer, so the first line is
-                    ' always skipped as a header.
-                    CsvFieald.ReadFields()
-                End If
+                Try
+                    '１行目は列名なのでスキップ
+                    If Me.chkTitleHeader.Checked = True Then
+                        ' chkTitleHeader is hidden and checked in the designer, so the first line is
+                        ' always skipped as a header.
+                        CsvFieald.ReadFields()
+                    End If
 
-                While Not CsvFieald.EndOfData
-                    newRow = ImportData.NewRow
-                    ' A line with more fields than the table has columns makes ItemArray throw.
-                    ' The outer Catch then reports that the whole file failed to load.
-                    newRow.ItemArray = CsvFieald.ReadFields
-                    'データセットにnullを保存できないため、空白を入れる
-                    For cnt As Integer = 0 To ImportData.Columns.Count - 1
-                        If newRow(cnt) Is DBNull.Value Then
-                            newRow(cnt) = String.Empty
-                        End If
-                    Next
-                    ImportData.Rows.Add(newRow)
-                End While
-                CsvFieald.Close()
+                    While Not CsvFieald.EndOfData
+                        newRow = ImportData.NewRow
+                        ' A line with more fields than the table has columns makes ItemArray throw.
+                        ' The outer Catch then reports that the whole file failed to load.
+                        newRow.ItemArray = CsvFieald.ReadFields
+                        'データセットにnullを保存できないため、空白を入れる
+                        For cnt As Integer = 0 To ImportData.Columns.Count - 1
+                            If newRow(cnt) Is DBNull.Value Then
+                                newRow(cnt) = String.Empty
+                            End If
+                        Next
+                        ImportData.Rows.Add(newRow)
+                    End While
+                Finally
+                    CsvFieald.Close()
+                End Try
 
                 ' Binding raises DataBindingComplete, which validates every row and runs one
                 ' database query per row. It does this before the exclude and result columns below
