@@ -273,14 +273,17 @@ Public Class frmHistoryMemo
                 Me.pctMemoFile.Visible = False
                 Me.pctMemoFile.Image = My.Resources.ファイルオープン
             Else
+                Dim OldImage As Image = Me.pctMemoFile.Image
                 Try
                     ' This throws for a missing or unreadable file, so the default image is used
                     ' instead.
-                    Dim FileIcon As Icon = Icon.ExtractAssociatedIcon(Me.m_strFilePath)
-                    Me.pctMemoFile.Image = FileIcon.ToBitmap
+                    Using FileIcon As Icon = Icon.ExtractAssociatedIcon(Me.m_strFilePath)
+                        Me.pctMemoFile.Image = FileIcon.ToBitmap
+                    End Using
                 Catch ex As Exception
                     Me.pctMemoFile.Image = My.Resources.ファイルオープン
                 End Try
+                If OldImage IsNot Nothing Then OldImage.Dispose()
                 Me.pctMemoFile.Visible = True
             End If
         End If
