@@ -250,6 +250,7 @@ Partial Public Class frmMain
             If Not dgvNameList.Tag = DispStatus.DispEnquete Then
 
                 '削除指定レコードの削除
+                dgvNameList.ClearSelection()
                 For Each dr As DataGridViewRow In dgvNameList.Rows
                     If CBool(dr.Cells("Delete").Value) Then
                         dr.Selected = True
@@ -505,11 +506,12 @@ Partial Public Class frmMain
                 strZipEntry = strZipEntry.Replace("\", "/")
 
                 Dim ze As New ZipEntry(strZipEntry)
-                Dim inRead As FileStream = New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+                Dim inRead As FileStream = Nothing
                 Dim buf As Byte() = New Byte(BUFFER_SIZE - 1) {}
                 Dim readLen As Integer
 
                 Try
+                    inRead = New FileStream(strFile, FileMode.Open, FileAccess.Read, FileShare.Read)
                     oszBackup.PutNextEntry(ze)
 
                     Dim percent As Integer
@@ -538,7 +540,7 @@ Partial Public Class frmMain
                     inRead.Close()
                 Catch ex As Exception
                     pbBackup.Close()
-                    inRead.Close()
+                    If inRead IsNot Nothing Then inRead.Close()
                     oszBackup.Close()
                     fszBackupFile.Close()
 
