@@ -655,19 +655,18 @@ Partial Public Class frmMain
         url.Append("mailto:")      'メーラーで開く
 
         'Subject
-        url.Append("?subject=" & m_dtEditCustomer.Rows.Item(0)("CustomerName") & " 様のメモ")
+        url.Append("?subject=" & EscapeMailtoText(Convert.ToString(m_dtEditCustomer.Rows.Item(0)("CustomerName"))) & " 様のメモ")
 
         Dim body As New StringBuilder
         ' The date is taken as shown in the grid, not as stored.
-        body.Append("日付: " & dgvMemberNote("ActDate", ri).EditedFormattedValue)
+        body.Append("日付: " & EscapeMailtoText(Convert.ToString(dgvMemberNote("ActDate", ri).EditedFormattedValue)))
         body.Append("%0D%0A%0D%0A")
-        body.Append(dgvMemberNote("NoteTitle", ri).Value)
+        body.Append(EscapeMailtoText(Convert.ToString(dgvMemberNote("NoteTitle", ri).Value)))
         body.Append("%0D%0A%0D%0A")
         If dgvMemberNote("NoteDetail", ri).Value IsNot DBNull.Value Then
-            ' Under Mono the memo box gives LF line breaks, so they are made CR LF first.
-            Dim strBody As String = Utility.Lf_To_CrLf(CStr(dgvMemberNote("NoteDetail", ri).Value))
-            ' Only CR LF pairs become %0D%0A; a lone CR or LF is passed on unchanged.
-            strBody = Replace(strBody, vbCrLf, "%0D%0A")
+            Dim strBody As String = CStr(dgvMemberNote("NoteDetail", ri).Value)
+            ' Every line break, CR LF or a lone CR or LF, becomes %0D%0A.
+            strBody = EscapeMailtoText(strBody)
             body.Append(strBody)
         End If
 
@@ -675,6 +674,19 @@ Partial Public Class frmMain
         ' The URL is opened through the shell with the program registered for mailto.
         System.Diagnostics.Process.Start(url.ToString)
     End Sub
+
+    Private Function EscapeMailtoText(ByVal text As String) As String
+        Dim sb As New StringBuilder(text)
+        sb.Replace("%", "%25")
+        sb.Replace("&", "%26")
+        sb.Replace("#", "%23")
+        sb.Replace("?", "%3F")
+        sb.Replace("+", "%2B")
+        sb.Replace(vbCrLf, vbLf)
+        sb.Replace(vbCr, vbLf)
+        sb.Replace(vbLf, "%0D%0A")
+        Return sb.ToString()
+    End Function
 
     Private Sub btnInputHistoryMemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInputHistoryMemo.Click
         AddHistoryMemo(Nothing)

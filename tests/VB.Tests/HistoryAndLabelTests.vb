@@ -65,17 +65,17 @@ Public Class HistoryAndLabelTests
         ' Edit the first stored memo from the context menu and save the edit.
         frm.dgvMemberNote.CurrentCell = frm.dgvMemberNote.Rows(0).Cells("NoteTitle")
         OnShown(Of frmHistoryMemo)(Sub(f)
-                                       f.txtSubject.Text = "初回カット"
+                                       f.txtSubject.Text = "カット&カラー"
                                        f.txtSubject.Modified = True
                                        f.btnEntryItem.PerformClick()
                                    End Sub)
         frm.cnsMemberNoteModify.PerformClick()
-        Assert.Equal({"初回カット", "電話"}, NoteTitles(frm))
+        Assert.Equal({"カット&カラー", "電話"}, NoteTitles(frm))
         Assert.Equal({"削除", "日付", "件  名"}, Headers(frm.dgvMemberNote))
         Answer(DialogResult.Yes)
         frm.btnTab4Save.PerformClick()
         adp.FillByCustomerID(notes, id)
-        Assert.Equal({"初回カット", "電話"}, notes.Select("", "LineNo").Select(Function(r) CStr(r("NoteTitle"))).ToArray())
+        Assert.Equal({"カット&カラー", "電話"}, notes.Select("", "LineNo").Select(Function(r) CStr(r("NoteTitle"))).ToArray())
 
         ' A click on the earlier day in the calendar selects its memo; its file goes to the desktop.
         Dim cal As Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti = Find(Of Infragistics.Win.UltraWinSchedule.UltraMonthViewMulti)(frm, "umvmRecordCalender")
@@ -83,7 +83,7 @@ Public Class HistoryAndLabelTests
                              Let d = cal.GetDayFromPoint(New Drawing.Point(x, y)) Where d IsNot Nothing AndAlso d.Date = earlier
                              Select New Drawing.Point(x, y)).First()
         cal.GetDayFromPoint(cell).Activated = True
-        Assert.Equal("初回カット", CStr(frm.dgvMemberNote.SelectedRows(0).Cells("NoteTitle").Value))
+        Assert.Equal("カット&カラー", CStr(frm.dgvMemberNote.SelectedRows(0).Cells("NoteTitle").Value))
         Assert.Equal("カット" & vbLf & "ブロー", frm.txtMemberNoteDetails.Text)
         Dim clicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         clicked.Invoke(frm.lnkMemoFilePath, {New LinkLabelLinkClickedEventArgs(frm.lnkMemoFilePath.Links(0))})
@@ -93,7 +93,8 @@ Public Class HistoryAndLabelTests
         frm.btnMemoMail.PerformClick()
         Dim mail As String = Opened()
         Assert.StartsWith("mailto:?subject=山田太郎 様のメモ&body=日付: " & earlier.ToString("yyyy/MM/dd"), mail)
-        Assert.Contains("カット%0D%0Aブロー", mail)
+        ' The & of the title is encoded, so the body goes on past it.
+        Assert.Contains("カット%26カラー%0D%0A%0D%0Aカット%0D%0Aブロー", mail)
 
         ' Print the memos: the report viewer under MDIParent shows their texts.
         frm.btnMemoReport.PerformClick()
@@ -104,7 +105,7 @@ Public Class HistoryAndLabelTests
         Dim report As frmReport = Application.OpenForms.OfType(Of frmReport)().First()
         Assert.Equal("MDIParent", report.MdiParent.Name)
         Dim texts As String() = report.Viewer.Document.Pages.SelectMany(Function(p) p.Items).Select(Function(i) i.Text).ToArray()
-        Assert.Contains("初回カット", texts)
+        Assert.Contains("カット&カラー", texts)
         Assert.Contains("カット" & vbLf & "ブロー", texts)
         Assert.Contains(earlier.ToString("yyyy/MM/dd"), texts)
         report.MdiParent.Close()
