@@ -88,6 +88,7 @@ Partial Public Class frmMain
             SetColorNoteCalendarDate(Utility.Str8ToDate(drNewMemo.ActDate))
 
         End If
+        frmAddForm.Dispose()
     End Sub
 
     Private Sub ModifyMemberNote(ByVal intRowIndex As Integer)
@@ -186,6 +187,7 @@ Partial Public Class frmMain
             SetColorNoteCalendarDate(dtAct)
 
         End If
+        frmEdit.Dispose()
     End Sub
 
 #End Region
@@ -383,6 +385,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub lnkMemoFilePath_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkMemoFilePath.TextChanged
         '20110620 ファイルの種類に合わせてアイコンを変える
+        Dim oldImage As System.Drawing.Image = pctMemoFile.Image
         If String.IsNullOrEmpty(lnkMemoFilePath.Text) = True Then
             pctMemoFile.Visible = False
             pctMemoFile.Image = My.Resources.ファイルオープン
@@ -390,11 +393,13 @@ Partial Public Class frmMain
             Try
                 Dim fileIcon As Icon = System.Drawing.Icon.ExtractAssociatedIcon(lnkMemoFilePath.Tag)
                 pctMemoFile.Image = fileIcon.ToBitmap
+                fileIcon.Dispose()
             Catch ex As Exception
                 pctMemoFile.Image = My.Resources.ファイルオープン
             End Try
             pctMemoFile.Visible = True
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 #End Region
