@@ -181,7 +181,7 @@ Partial Public Class frmMain
                 txtOfficeAddress2.Text = addr.AddressLine
                 txtOfficeAddress2.Modified = True
             End If
-        ElseIf Not String.IsNullOrEmpty(txtOfficeAddress2.Text) OrElse String.IsNullOrEmpty(txtOfficeZipCode.Text) Then
+        ElseIf String.IsNullOrEmpty(txtOfficeZipCode.Text) Then
             'フォーム生成
             Dim frm As New frmZipSearch
             frm.Owner = Me
