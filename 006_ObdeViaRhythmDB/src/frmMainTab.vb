@@ -57,9 +57,7 @@ Partial Public Class frmMain
                 If dt.Rows(i)("Address3") IsNot DBNull.Value Then
                     dt.Rows(i)("住所(県以外)") = dt.Rows(i)("住所(県以外)") & dt.Rows(i)("Address3")
                 End If
-                If dt.Rows(i)("OfficeAddress1") IsNot DBNull.Value Then
-                    dt.Rows(i)("勤務先住所") = dt.Rows(i)("OfficeAddress1")
-                End If
+                ' The office address column likewise leaves out OfficeAddress1, shown as 県(勤).
                 If dt.Rows(i)("OfficeAddress2") IsNot DBNull.Value Then
                     dt.Rows(i)("勤務先住所") = dt.Rows(i)("OfficeAddress2")
                 End If
@@ -375,11 +373,13 @@ Partial Public Class frmMain
             If checked = False Then
                 ' With nothing ticked the dialog is never shown and the handler returns.
                 MessageBox_Rhythm.Show("表示する項目が", EnumDef.MessageBoxTextMode.DidNotSelectAnyItem)
+                frm.Dispose()
                 Exit Sub
             End If
 
             ' Modal: the handler does not return until the result window is closed.
             frm.ShowDialog(Me)
+            frm.Dispose()
 
         Else
             '該当データがありません

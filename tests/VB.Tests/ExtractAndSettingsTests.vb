@@ -28,10 +28,12 @@ Public Class ExtractAndSettingsTests
 
     <Fact>
     Public Sub ExtractionListsTheCustomersAndMailsThemAll()
-        Dim frm As frmMain = ExtractionTabOver({"CustomerName=aoki", "MailAddress1=aoki@example.jp"}, {"CustomerName=inoue", "MailAddress1=inoue@example.jp"})
+        Dim frm As frmMain = ExtractionTabOver({"CustomerName=aoki", "MailAddress1=aoki@example.jp", "OfficeAddress1=東京都", "OfficeAddress3=丸の内ビル"}, {"CustomerName=inoue", "MailAddress1=inoue@example.jp"})
         frm.chkPCMailAddress.Checked = True
         Dim csv As String = IO.Path.Combine(IO.Path.GetTempPath(), "RhythmTests", Guid.NewGuid().ToString("N") & ".csv")
+        Dim office As String = Nothing
         Dim names As List(Of String) = Extract(frm, Sub(result)
+                                                        office = CStr(result.dgvExtract("勤務先住所", 0).Value)
                                                         result.btnMail1AllCheck.PerformClick()
                                                         Answer(DialogResult.OK)
                                                         result.btnSendMail.PerformClick()
@@ -47,6 +49,8 @@ Public Class ExtractAndSettingsTests
                                                         result.btnSaveCsvFileAll.PerformClick()
                                                     End Sub)
         Assert.Equal(2, names.Count)
+        ' 勤務先住所(県以外) leaves the prefecture to its own column.
+        Assert.Equal("丸の内ビル", office)
         Dim handed As String = Opened()
         Assert.StartsWith("mailto:", handed)
         Assert.Contains("bcc=aoki@example.jp;inoue@example.jp;", handed)
