@@ -373,6 +373,7 @@ Public Class frmRegOwnerInfo
             ' Only the Job and Reason grids are handled with a Delete check column here. Checked
             ' rows are selected, then removed.
             If dspStat = EnumDef.DispStatus.JobDisp Or dspStat = EnumDef.DispStatus.ReasonDisp Then
+                Me.dgvNameList.ClearSelection()
                 For Each objRow As DataGridViewRow In Me.dgvNameList.Rows
                     If CBool(objRow.Cells("Delete").Value) Then
                         objRow.Selected = True
