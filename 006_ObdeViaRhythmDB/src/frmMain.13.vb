@@ -672,7 +672,7 @@ Partial Public Class frmMain
 
         url.Append("&body=" & body.ToString)
         ' The URL is opened through the shell with the program registered for mailto.
-        System.Diagnostics.Process.Start(url.ToString)
+        OpenWithShell(url.ToString)
     End Sub
 
     Private Function EscapeMailtoText(ByVal text As String) As String

@@ -162,7 +162,7 @@ Partial Public Class frmMain
         Const FORUM_PAGE As String = "http://forum.example/modules/d3forum/index.php?forum_id=1"
 
         ' The page opens in whatever the shell uses for URLs, normally the default browser.
-        System.Diagnostics.Process.Start(FORUM_PAGE)
+        OpenWithShell(FORUM_PAGE)
 
     End Sub
 

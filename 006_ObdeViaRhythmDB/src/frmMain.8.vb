@@ -140,7 +140,7 @@ Partial Public Class frmMain
             ' UrlEncode encodes as UTF-8, which matches ie=UTF-8 in the query.
             Url &= HttpUtility.UrlEncode(cboAddress1.Text & txtAddress2.Text)
             Url &= "&lr=lang_ja&um=1&ie=UTF-8&sa=N&tab=wl&z=15"
-            Process.Start(Url)
+            OpenWithShell(Url)
         End If
     End Sub
 
@@ -156,16 +156,28 @@ Partial Public Class frmMain
                 If txtPCMail.Text <> "" Then
                     ' An empty address opens nothing, and a filled one is handed to the
                     ' default mail program.
-                    Process.Start("mailto:" & txtPCMail.Text)
+                    OpenWithShell("mailto:" & txtPCMail.Text)
                 End If
 
             Case sender.Equals(btnMail2)
                 If txtSubMail.Text <> "" Then
-                    Process.Start("mailto:" & txtSubMail.Text)
+                    OpenWithShell("mailto:" & txtSubMail.Text)
                 End If
 
         End Select
 
+    End Sub
+
+    ''' <summary>
+    ''' Opens a web or mailto address with the program registered for it. With no such program the
+    ''' failure is shown as a warning, as the memo file link does, instead of ending the application.
+    ''' </summary>
+    Private Sub OpenWithShell(ByVal target As String)
+        Try
+            Process.Start(target)
+        Catch ex As Exception
+            MessageBox_Rhythm.Show(ex.Message, EnumDef.MessageBoxIconMode.Warning)
+        End Try
     End Sub
 
 #Region "基本情報　郵便番号検索"
@@ -214,7 +226,7 @@ Partial Public Class frmMain
                 txtURL.Text = "http://" & txtURL.Text
             End If
 
-            Process.Start(txtURL.Text)
+            OpenWithShell(txtURL.Text)
         End If
 
     End Sub
@@ -246,7 +258,7 @@ Partial Public Class frmMain
             Dim Url As String = "http://maps.google.co.jp/maps?hl=ja&q="
             Url &= HttpUtility.UrlEncode(cboOfficeAddress1.Text & txtOfficeAddress2.Text)
             Url &= "&lr=lang_ja&um=1&ie=UTF-8&sa=N&tab=wl&z=15"
-            Process.Start(Url)
+            OpenWithShell(Url)
         End If
     End Sub
 #End Region

@@ -15,7 +15,12 @@ Namespace Global.System.Diagnostics
             If Not target.Contains(":") OrElse target.StartsWith("/") Then target = target.Replace("\"c, "/"c)
             Dim opener As New ProcessStartInfo("xdg-open", """" & target.Replace("""", "\""") & """") With {.UseShellExecute = False}
             Dim framework As Type = GetType(ProcessStartInfo).Assembly.GetType("System.Diagnostics.Process")
-            Return framework.GetMethod("Start", New Type() {GetType(ProcessStartInfo)}).Invoke(Nothing, New Object() {opener})
+            Try
+                Return framework.GetMethod("Start", New Type() {GetType(ProcessStartInfo)}).Invoke(Nothing, New Object() {opener})
+            Catch ex As Reflection.TargetInvocationException
+                ' With no xdg-open the framework's own error (Win32Exception) reaches the caller.
+                Throw ex.InnerException
+            End Try
         End Function
 
     End Class
