@@ -148,7 +148,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' メール起動時処理
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMail1.Click, btnMail2.Click
+    Private Sub btnMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMail1.Click, btnMail2.Click
         ' Select Case True runs the first Case that is True, so the sender decides which
         ' address is used.
         Select Case True 'btnMail1 と btnMail2 のどちらが選択されたかチェックする
