@@ -664,10 +664,8 @@ Partial Public Class frmMain
         body.Append(EscapeMailtoText(Convert.ToString(dgvMemberNote("NoteTitle", ri).Value)))
         body.Append("%0D%0A%0D%0A")
         If dgvMemberNote("NoteDetail", ri).Value IsNot DBNull.Value Then
-            Dim strBody As String = CStr(dgvMemberNote("NoteDetail", ri).Value)
             ' Every line break, CR LF or a lone CR or LF, becomes %0D%0A.
-            strBody = EscapeMailtoText(strBody)
-            body.Append(strBody)
+            body.Append(EscapeMailtoText(CStr(dgvMemberNote("NoteDetail", ri).Value)))
         End If
 
         url.Append("&body=" & body.ToString)
